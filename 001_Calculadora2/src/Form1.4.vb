@@ -1,0 +1,284 @@
+Imports System.Data.OleDb
+Imports System.Xml
+Imports System.Windows
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub init()
+        For i As Int16 = 1 To 10
+            ' Val turns non-numeric text into 0. Math.Round rounds halves to even, so 12.5 becomes
+            ' 12.
+            Me.GroupBox1.Controls("AnAnz" & i).Text = Math.Round(Val(Me.GroupBox1.Controls("AnAnz" & i).Text))
+            Me.GroupBox1.Controls("AnL" & i).Text = Math.Round(Val(Me.GroupBox1.Controls("AnL" & i).Text))
+            ' This reads AnAnz after the rounding above. For example, 13 with proA 0.25 gives 3.
+            Me.GroupBox1.Controls("AnV" & i).Text = Math.Round(Val(Me.GroupBox1.Controls("AnAnz" & i).Text) * proA)
+            Me.GroupBox2.Controls("VerAnz" & i).Text = Math.Round(Val(Me.GroupBox2.Controls("VerAnz" & i).Text))
+            Me.GroupBox2.Controls("VerL" & i).Text = Math.Round(Val(Me.GroupBox2.Controls("VerL" & i).Text))
+            Me.GroupBox2.Controls("VerV" & i).Text = Math.Round(Val(Me.GroupBox2.Controls("VerAnz" & i).Text) * proV)
+        Next
+    End Sub
+    ''' <summary>
+    ''' Tiefe 0 returns the affected-row count, 1 the first cell, and 2 a list of rows. Any other
+    ''' value returns Nothing. Each call opens and closes the connection itself.
+    ''' </summary>
+    Private Function ermittler(Befehl As String, Tiefe As Integer)
+        Dim befragen As OleDbCommand
+        Dim reader As OleDbDataReader
+        Dim returnobject
+        Dim values As Object()
+        Select Case Tiefe
+            Case 0
+                befragen = New OleDbCommand(Befehl)
+                befragen.Connection = Me.datenbank
+                Me.datenbank.Open()
+                returnobject = befragen.ExecuteNonQuery()
+                Me.datenbank.Close()
+            Case 1
+                befragen = New OleDbCommand(Befehl)
+                befragen.Connection = Me.datenbank
+                Me.datenbank.Open()
+                returnobject = befragen.ExecuteScalar()
+                Me.datenbank.Close()
+            Case 2
+                Dim listereturn As New List(Of List(Of Object))
+                befragen = New OleDbCommand(Befehl)
+                befragen.Connection = Me.datenbank
+                Me.datenbank.Open()
+                reader = befragen.ExecuteReader()
+                While reader.Read()
+                    ' The VB upper bound makes FieldCount+1 slots, so each row list ends with one
+                    ' extra Nothing entry.
+                    ReDim values(reader.FieldCount)
+                    reader.GetValues(values)
+                    listereturn.Add(values.ToList)
+                End While
+                Me.datenbank.Close()
+                returnobject = listereturn
+        End Select
+        Return returnobject
+    End Function
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If aktoff.Held Is Nothing Then
+            Exit Sub
+        End If
+
+        For i As Int16 = 1 To 10
+            Dim Bilding As PictureBox
+            Bilding = Me.GroupBox1.Controls("AP" & i)
+            ' + binds before &, so index 2 with i=3 loads resource "_23".
+            Bilding.Image = My.Resources.ResourceManager.GetObject("_" & (Me.ComboBox1.SelectedIndex * 10) + i)
+        Next
+        aktoff.art(0) = Me.ComboBox1.SelectedIndex
+
+        If Me.ComboBox2.SelectedItem Is Nothing Then
+            Exit Sub
+        End If
+
+        Dim tempsatz As kampfsatz = offer.Item(Me.ComboBox2.SelectedItem)
+        tempsatz.art(0) = Me.ComboBox1.SelectedIndex
+
+
+    End Sub
+
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
+        Dim tempsatz As kampfsatz
+        If Me.ComboBox3.SelectedItem Is Nothing Then
+            Exit Sub
+        End If
+
+        For i As Int16 = 1 To 10
+            Dim Bilding As PictureBox
+            Bilding = Me.GroupBox2.Controls("VP" & i)
+            Bilding.Image = My.Resources.ResourceManager.GetObject("_" & (Me.ComboBox4.SelectedIndex * 10) + i)
+        Next
+
+        tempsatz = Me.deffer.Item(Me.ComboBox3.SelectedItem)
+        tempsatz.art(0) = Me.ComboBox4.SelectedIndex
+
+        ' The same key is updated in both deffer and aktdeffer.
+        If aktdeffer.ContainsKey(Me.ComboBox3.SelectedItem) Then
+            tempsatz = Me.aktdeffer.Item(Me.ComboBox3.SelectedItem)
+            tempsatz.art(0) = Me.ComboBox4.SelectedIndex
+        End If
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        Me.ToolStripStatusLabel1.Text = Me.Sprache(49)
+        Me.ToolStripProgressBar1.Value = 0
+
+        ' This lets the status text and progress bar repaint before the calculation blocks the UI
+        ' thread.
+        Application.DoEvents()
+
+        Dim W1, W2, LV As Integer
+        Dim W4, ENM, NM0, Schaden1 As Double
+        Dim Text As String
+        W1 = NumericUpDown_1.Value
+        W2 = NumericUpDown_2.Value
+        W4 = 1.029542
+        ENM = 1.021
+        NM0 = -0.303579124
+
+        Dim werte As Integer
+        ' Only when NumericUpDown_5 exceeds NumericUpDown_6 does the negative exponent push
+        ' Schaden1 above 1. For example, 10 against 5 gives 0.5^-0.3036, about 1.234.
+        If NumericUpDown_5.Value > NumericUpDown_6.Value Then
+            Schaden1 = (NumericUpDown_6.Value / NumericUpDown_5.Value) ^ NM0
+        Else
+            Schaden1 = 1
+        End If
+
+        ' The cap of 1.85 is reached once NumericUpDown_6/NumericUpDown_5 falls below about 0.132.
+        If Schaden1 > 1.85 Then Schaden1 = 1.85
+
+        ' Losses are Schaden1 times the rounded ((W2*20*W4^L4)/(W1*35*ENM^L3))^1.5*W1. With
+        ' W1=100, W2=50, both levels 0 and Schaden1=1: (1000/3500)^1.5*100 = 15.27, so 15 lost. A
+        ' W1 of 0 makes the quotient non-finite and the Integer assignment throws.
+        werte = (Schaden1 * Math.Round((((W2 * 20 * W4 ^ NumericUpDown_4.Value) / (W1 * 35 * ENM ^ NumericUpDown_3.Value)) ^ 1.5) * W1))
+
+        Me.ToolStripProgressBar1.Value = 50
+        Application.DoEvents()
+
+        If W2 * 20 * W4 ^ NumericUpDown_4.Value > W1 * 35 * ENM ^ NumericUpDown_3.Value Or werte >= W1 Then
+            Text = Sprache(115)
+        Else
+            Text = Sprache(116) & W1 - werte & Sprache(117)
+        End If
+        Text = Text & vbCrLf & vbCrLf
+
+        ' With the example inputs, 100*35/20 gives 175. A larger Schaden1 lowers this through its
+        ' 2/3 power.
+        LV = W1 * 35 * ENM ^ NumericUpDown_3.Value / (20 * W4 ^ NumericUpDown_4.Value) / (Schaden1 ^ ((1 / 3) * 2))
+        Text = Text & Sprache(118) & LV & Sprache(119)
+        Text = Text & vbCrLf & vbCrLf
+
+        Dim angriffe As Int32
+        ' This rounds the attack count up: with the same inputs, 50*20/35 = 28.57 gives 29.
+        angriffe = Math.Ceiling(W2 * ((20 * W4 ^ NumericUpDown_4.Value) / (35 * ENM ^ NumericUpDown_3.Value)) * (Schaden1 ^ ((1 / 3) * 2)))
+
+        Dim werte2 As Integer
+
+        werte2 = (Schaden1 * Math.Round((((W2 * 20 * W4 ^ NumericUpDown_4.Value) / (W1 * 35 * ENM ^ NumericUpDown_3.Value)) ^ 1.5) * W1))
+        ' One attack is added when the losses reach the count or the defender outweighs that many
+        ' attackers. For 29 attackers, 1000 against 29*35 = 1015 adds none.
+        If werte2 >= angriffe Or W2 * 20 * W4 ^ NumericUpDown_4.Value > angriffe * 35 * ENM ^ NumericUpDown_3.Value Then angriffe += 1
+        Text = Text & Sprache(120) & angriffe & Sprache(121)
+
+        Me.TextBox65.Text = Text
+
+        Me.ToolStripStatusLabel1.Text = Sprache(50)
+        Me.ToolStripProgressBar1.Value = 100
+
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        Me.ToolStripStatusLabel1.Text = Me.Sprache(49)
+        Me.ToolStripProgressBar1.Value = 0
+
+        Application.DoEvents()
+
+        Dim Level As Int16
+        Dim Text As String
+
+        Dim techl1 As Int16
+        techl1 = Me.NumericUpDown_04.Value
+        Dim techl2 As Int16
+        techl2 = Me.NumericUpDown_05.Value
+        Dim rLML As Int16
+        rLML = Me.NumericUpDown_03.Value
+        Dim rLCP As Int32
+        rLCP = Me.NumericUpDown_01.Value
+        Dim W2 As Int16
+        W2 = Me.NumericUpDown_02.Value
+        Dim CB As Double
+        CB = 1
+
+        Dim minLCP As Int32
+
+        ' For W2=10 and rLML=0, (100+10+5)/8 = 14.375, stored as 14. Each rLML step multiplies by
+        ' 0.098.
+        minLCP = (((W2 ^ 2 + W2 + 5) * (0.098 ^ rLML)) / 8)
+
+        If rLCP > 0 Then
+            ' This inverts the minLCP formula: at rLML 0, 8*rLCP-4.75 = (L+0.5)^2. rLCP=14 gives
+            ' sqrt(107.25)-0.5 = 9.86, stored as 10. Level stays 0 when rLCP is 0.
+            Level = System.Math.Sqrt(-4.75 + (rLCP * (8 / 0.098 ^ rLML))) - 0.5
+        End If
+        Me.ToolStripProgressBar1.Value = 50
+        Application.DoEvents()
+
+        If rLCP = 0 Then
+            Text = Sprache(122) & minLCP & Sprache(123)
+        End If
+
+        ' When both inputs are 0, this text replaces the one set just above.
+        If W2 = 0 Then
+            Text = Sprache(124) & Level & Sprache(125)
+        End If
+
+        If rLCP > 0 And W2 > 0 Then
+
+            If Level >= W2 Then
+                Text = Sprache(126)
+            Else
+                Text = Sprache(127)
+            End If
+            Text = Text & vbCrLf & vbCrLf & Sprache(128) & Level & Sprache(129) & minLCP & Sprache(130)
+        End If
+
+        Me.TextBox64.Text = Text
+
+        Me.ToolStripStatusLabel1.Text = Sprache(50)
+        Me.ToolStripProgressBar1.Value = 100
+
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Button1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.MouseEnter, Button2.MouseEnter, Button3.MouseEnter, Button4.MouseEnter, Button5.MouseEnter
+        ' A name "ButtonN" maps to Sprache(N+43), so Button3 shows entry 46. Leaving restores
+        ' entry 43.
+        Me.Label1.Text = Sprache(Val(sender.name.substring("Button".Length)) + 43)
+    End Sub
+
+    Private Sub Button1_Mouseleave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.MouseLeave, Button2.MouseLeave, Button3.MouseLeave, Button4.MouseLeave, Button5.MouseLeave
+        Me.Label1.Text = Sprache(43)
+    End Sub
+
+    Private Sub lan(ByVal Sprech As String)
+        Sprache.Clear()
+        Dim befragen As OleDbCommand
+        Dim reader As OleDbDataReader
+        ' Brackets are stripped so the name cannot end the bracketed column identifier. Rows are
+        ' ordered by ID, so Sprache indices follow that order.
+        befragen = New OleDbCommand("Select [" & Replace(Replace(Sprech, "[", ""), "]", "") & "] from Sprache ORDER BY ID")
+        befragen.Connection = Me.datenbank
+        Me.datenbank.Open()
+        reader = befragen.ExecuteReader()
+        While reader.Read()
+            Dim temp As Object = reader.GetValue(0)
+            Dim temp2 As String
+            If temp IsNot DBNull.Value Then
+                temp2 = temp
+            Else
+                ' DBNull becomes an empty text, so every ID still keeps its position.
+                temp2 = ""
+            End If
+            Sprache.Add(temp2)
+        End While
+        Me.datenbank.Close()
+        ' This runs only after Sprache has been refilled.
+        Me.initialize()
+    End Sub
+
+    Private Sub kasimdorfex()
+        ' The relative path resolves against the working directory. The file is created first so
+        ' xmlakt always finds it.
+        If My.Computer.FileSystem.FileExists("Speicher.xml") = False Then
+            Me.xmlers()
+        End If
+        Me.xmlakt()
+    End Sub
+End Class

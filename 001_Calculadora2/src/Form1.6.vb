@@ -1,0 +1,360 @@
+Imports System.Data.OleDb
+Imports System.Xml
+Imports System.Text
+Imports System.Windows.Forms
+Imports System.Decimal
+Imports System.Math
+
+Imports ADOX
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' With parsen set, the values are joined with trenner and the leading separator is cut off, so
+    ''' {1, 2, 3} with "," gives "1,2,3". That path needs at least one element. Otherwise only
+    ''' was(0) is split.
+    ''' </summary>
+    Private Function arrayparse(ByVal was() As Object, ByVal trenner As Char, ByVal parsen As Boolean) As String()
+        Dim wasl As New List(Of String)
+        If parsen Then
+            wasl.Add("")
+            For int16 As Short = 0 To was.Count - 1
+                wasl(0) &= trenner & was(int16)
+            Next
+            wasl(0) = wasl(0).Substring(1)
+        Else
+            wasl = was(0).Split(trenner).ToList
+        End If
+        Return wasl.ToArray
+    End Function
+
+    Private Function xmlatr(ByVal ober As XmlDocument, ByVal name As String, ByVal value As String) As XmlAttribute
+        Dim atrib As XmlAttribute = ober.CreateAttribute(name)
+        atrib.Value = value
+        Return atrib
+    End Function
+    ''' <summary>
+    ''' Element names are stored encoded, because XML names cannot hold arbitrary text. Encoding
+    ''' turns each character into "_" plus its character code, so "ab" becomes "_97_98". Decoding
+    ''' trims the outer underscores, splits on "_" and maps each code back with Chr.
+    ''' </summary>
+    Private Function idler(ByVal was As String, Optional ByVal verschl As Boolean = True) As String
+        Dim wert As String
+        Dim tr = was.Trim("_")
+        If verschl Then
+            For iw16 As Short = 0 To was.Count - 1
+                wert &= "_" & Asc(was(iw16))
+            Next
+        Else
+            For iw As Short = 0 To tr.Split("_").Count - 1
+                wert &= Chr(tr.Split("_")(iw))
+            Next
+        End If
+        Return wert
+    End Function
+    Private Sub xmlred()
+        Dim element As XmlElement
+        Dim node As XmlNode
+
+        If My.Computer.FileSystem.FileExists("Speicher.xml") = False Then Exit Sub
+
+        Dim doc As New XmlDocument
+        doc.Load("Speicher.xml")
+
+        ' Missing sections are added only to the in-memory document so the lookups below find a
+        ' node. Nothing here saves them back to the file.
+        node = doc.SelectSingleNode("/Calculadora/KaSim[1]")
+        If node Is Nothing Then
+            element = doc.CreateElement("KaSim")
+            doc.DocumentElement.AppendChild(element)
+        End If
+        node = doc.SelectSingleNode("/Calculadora/Global[1]")
+        If node Is Nothing Then
+            element = doc.CreateElement("Global")
+            doc.DocumentElement.AppendChild(element)
+        End If
+        node = doc.SelectSingleNode("/Calculadora/Ressie[1]")
+        If node Is Nothing Then
+            element = doc.CreateElement("Ressie")
+            doc.DocumentElement.AppendChild(element)
+        End If
+        node = doc.SelectSingleNode("/Calculadora/Kultur[1]")
+        If node Is Nothing Then
+            element = doc.CreateElement("Kultur")
+            doc.DocumentElement.AppendChild(element)
+        End If
+        node = doc.SelectSingleNode("/Calculadora/WegZeit[1]")
+        If node Is Nothing Then
+            element = doc.CreateElement("WegZeit")
+            doc.DocumentElement.AppendChild(element)
+        End If
+        node = doc.SelectSingleNode("/Calculadora/Truppen[1]")
+        If node Is Nothing Then
+            element = doc.CreateElement("Truppen")
+            doc.DocumentElement.AppendChild(element)
+        End If
+
+        Dim knoten As XmlNode = doc.SelectSingleNode("/Calculadora/KaSim[1]")
+        For int16 As Short = 0 To knoten.ChildNodes.Count - 1
+            Dim knoto As XmlNode = knoten.ChildNodes(int16)
+            Dim ka As kampfsatz
+            ka.angreifer = knoto.Attributes("angreifer").Value
+            ' An empty angeg leaves ka.angeg unassigned instead of failing in CBool.
+            If knoto.Attributes("angeg").Value <> "" Then
+                ka.angeg = {CBool(knoto.Attributes("angeg").Value)}
+            End If
+            ka.Anzahl = array64konvert(knoto.Attributes("Anzahl").Value.Split(Chr(2)))
+            ka.Stufe = array16konvert(knoto.Attributes("Stufe").Value.Split(Chr(2)))
+            ka.art = {CShort(knoto.Attributes("art").Value)}
+            ' Val turns a non-numeric ew into 0, while CShort on art throws for one.
+            ka.ew = {CInt(Val(knoto.Attributes("ew").Value))}
+            ka.Gold = {CBool(knoto.Attributes("Gold").Value)}
+            ' Held must hold at least three Chr(2)-separated numbers.
+            ka.Held = {CDbl(knoto.Attributes("Held").Value.Split(Chr(2))(0)), CDbl(knoto.Attributes("Held").Value.Split(Chr(2))(1)), CDbl(knoto.Attributes("Held").Value.Split(Chr(2))(2))}
+
+            ' The angreifer flag decides the dictionary. The key is the decoded element name, so a
+            ' duplicate name makes Add throw.
+            If ka.angreifer Then
+                offer.Add(idler(knoto.Name, False), ka)
+            Else
+                deffer.Add(idler(knoto.Name, False), ka)
+            End If
+
+        Next
+        'Global-Dating
+        knoten = doc.SelectSingleNode("/Calculadora/Global[1]")
+        glospra = knoten("Start").Attributes("Sprache").Value
+        ToolStripComboBox1.SelectedIndex = knoten("Start").Attributes("Beginn").Value
+
+        'Kulturpunkte
+        knoten = doc.SelectSingleNode("/Calculadora/Kultur[1]")
+        For int16 As Short = 0 To knoten.ChildNodes.Count - 1
+            Dim ccc As New List(Of Short)
+            ccc.Clear()
+            For in2 = 0 To knoten.ChildNodes(int16).Attributes("Anzahl").Value.Split(Chr(2)).Count - 1
+                ccc.Add(Val(knoten.ChildNodes(int16).Attributes("Anzahl").Value.Split(Chr(2))(in2)))
+            Next
+            kultdorf.Add(idler(knoten.ChildNodes(int16).Name, False), ccc.ToArray)
+        Next
+
+        'Wegezeitrechnung
+        knoten = doc.SelectSingleNode("/Calculadora/WegZeit[1]")
+        If knoten IsNot Nothing Then
+            ' Koord must hold four Chr(2)-separated parts, one for each coordinate box.
+            Dim ca = knoten("CurKoords").Attributes("Koord").Value.Split(Chr(2))
+            TextBox6.Text = ca(0)
+            TextBox7.Text = ca(1)
+            TextBox8.Text = ca(2)
+            TextBox9.Text = ca(3)
+        End If
+
+        'Rohstoffspeicher
+        knoten = doc.SelectSingleNode("/Calculadora/Ressie[1]")
+        If knoten IsNot Nothing Then
+            For int16 As Short = 0 To knoten.ChildNodes.Count - 1
+                ComboBox8.Items.Add(idler(knoten.ChildNodes(int16).Name, False))
+                ' Storage and production are joined with Chr(2) into one Long array, storage
+                ' values first. For example, Lager "800·800" and Produktion "30·40" give {800,
+                ' 800, 30, 40}. A non-numeric part makes the implicit conversion throw.
+                Dim wasd = knoten.ChildNodes(int16).Attributes("Lager").Value & Chr(2) & knoten.ChildNodes(int16).Attributes("Produktion").Value
+                Dim ca = wasd.Split(Chr(2))
+                Dim res(ca.Count - 1) As Long
+                For c31 As Short = 0 To ca.Count - 1
+                    res(c31) = ca(c31)
+                Next
+                resdorf.Add(idler(knoten.ChildNodes(int16).Name, False), res)
+            Next
+        End If
+
+        'Truppen
+        knoten = doc.SelectSingleNode("/Calculadora/Truppen[1]")
+        If knoten IsNot Nothing Then
+            For int16 As Short = 0 To knoten.ChildNodes.Count - 1
+                ' The server list lives under the encoded name "serlis". Every other child of
+                ' Truppen is read as an alliance, so that name must not be used for an alliance.
+                If knoten.ChildNodes(int16).Name = idler("serlis") Then
+                    servli.AddRange(knoten.ChildNodes(int16).Attributes("Server").Value.Split(Chr(2)))
+                    ComboBox17.Items.AddRange(knoten.ChildNodes(int16).Attributes("Server").Value.Split(Chr(2)))
+                    ComboBox18.Items.AddRange(knoten.ChildNodes(int16).Attributes("Server").Value.Split(Chr(2)))
+                    Continue For
+                End If
+                allis.Add(knoten.ChildNodes(int16).Attributes("Daten").Value.Split(Chr(2)))
+                ComboBox13.Items.Add(idler(knoten.ChildNodes(int16).Name, False))
+            Next
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Val reads the leading number and yields 0 for text without one, so bad parts become 0 rather
+    ''' than failing. For example, "12x" gives 12.
+    ''' </summary>
+    Private Function array64konvert(ByVal was() As String) As Long()
+        Dim neu(was.Count - 1) As Long
+        For int16 As Short = 0 To was.Count - 1
+            neu(int16) = Val(was(int16))
+        Next
+        Return neu
+    End Function
+    Private Function array16konvert(ByVal was() As String) As Int16()
+        Dim neu(was.Count - 1) As Int16
+        For int16 As Short = 0 To was.Count - 1
+            neu(int16) = Val(was(int16))
+        Next
+        Return neu
+    End Function
+    Private Sub xmlers()
+        Dim element As XmlElement
+        Dim dokament As New XmlDocument
+        element = dokament.CreateElement("Calculadora")
+        dokament.AppendChild(element)
+        element = dokament.CreateElement("KaSim")
+        dokament.DocumentElement.AppendChild(element)
+        element = dokament.CreateElement("Kultur")
+        dokament.DocumentElement.AppendChild(element)
+        element = dokament.CreateElement("WegZeit")
+        dokament.DocumentElement.AppendChild(element)
+        element = dokament.CreateElement("Truppen")
+        dokament.DocumentElement.AppendChild(element)
+        element = dokament.CreateElement("Global")
+        dokament.DocumentElement.AppendChild(element)
+        dokament.Save("Speicher.xml")
+
+    End Sub
+    Private Sub XMLWriter()
+        Dim ua As New UnicodeEncoding
+        Dim toschreiber As New XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.Desktop & "\test.xml", ua)
+        With toschreiber
+            .Formatting = Formatting.Indented
+            .Indentation = 4
+            .WriteStartDocument()
+            .WriteStartElement("KaSim")
+            Dim bl, bl2 As String
+            ' Only the attacker sets in offer are written.
+            For int16 As Short = 0 To offer.Count - 1
+                ' Exactly ten Anzahl and Stufe entries are expected per set.
+                For mw As Short = 0 To 9
+                    bl &= offer.ElementAt(int16).Value.Anzahl(mw) & Chr(2)
+                    bl2 &= offer.ElementAt(int16).Value.Stufe(mw) & Chr(2)
+                Next
+                ' This drops the separator left after the last value.
+                bl = bl.Trim(Chr(2))
+                bl2 = bl2.Trim(Chr(2))
+                .WriteStartElement(offer.ElementAt(int16).Key)
+                .WriteAttributeString("angeg", "nothing")
+                .WriteAttributeString("angreifer", offer.ElementAt(int16).Value.angreifer)
+                .WriteAttributeString("art", offer.ElementAt(int16).Value.art(0))
+                .WriteAttributeString("ew", offer.ElementAt(int16).Value.ew(0))
+                .WriteAttributeString("Gold", offer.ElementAt(int16).Value.Gold(0))
+                .WriteAttributeString("Held", offer.ElementAt(int16).Value.Held(0) & Chr(2) & offer.ElementAt(int16).Value.Held(1) & Chr(2) & offer.ElementAt(int16).Value.Held(2))
+                .WriteAttributeString("Anzahl", bl)
+                .WriteAttributeString("Stufe", bl2)
+                ' The buffers are reset so the next set does not inherit this one's values.
+                bl = Nothing : bl2 = Nothing
+                .WriteEndElement()
+            Next
+            .WriteEndElement()
+            .Close()
+        End With
+    End Sub
+    Private Sub XMLReader()
+        Dim reader As XmlReader
+        reader = New XmlTextReader("quickie.xml")
+        With reader
+            Do While reader.Read()
+                Select Case reader.NodeType
+                    Case XmlNodeType.Element
+                        Console.WriteLine("Es folgt ein Element vom Typ " & reader.Name)
+                        If reader.AttributeCount > 0 Then
+                            Do While reader.MoveToNextAttribute
+                                Console.WriteLine("Feldname: " & reader.Name & " -> Feldwert: " & reader.Value)
+                            Loop
+                        End If
+                    Case XmlNodeType.Text
+                        Console.WriteLine("Es folgt ein Text: " & reader.Value)
+                    Case XmlNodeType.Comment
+                        Console.WriteLine("Es folgt ein Kommentar: " & reader.Value)
+                End Select
+            Loop
+            .Close()
+        End With
+    End Sub
+
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        kasimdorfex()
+    End Sub
+    Private Sub datenbankerst()
+        Dim dattes As ADOX.Catalog
+        dattes = New ADOX.CatalogClass
+
+        Dim datenquelle As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.DirectoryPath & "/Daten.mdb; Jet OLEDB:Database Password=DB_PASSWORT;"
+
+        dattes.Create(datenquelle)
+        dattes = Nothing
+
+        datenbank.Open()
+        ' datenbank is only opened here, so it must already point at the file just created,
+        ' including its password.
+        Dim befehl As New OleDbCommand("Create Table Truppen(ID integer identity NOT NULL PRIMARY KEY, name varchar(50), Angriff integer, Vertinf integer, Vertkav integer, Holz long, Lehm long, Eisen long, Getreide long, Verbrauch short, Geschwindigkeit short, Typ short, Volk varchar(50), namstr integer);", datenbank)
+        befehl.ExecuteNonQuery()
+
+        ' This drops the first decoded character. Records are separated by Chr(2) and fields by
+        ' Chr(1).
+        Dim a1 = System.Text.Encoding.UTF8.GetString(My.Resources.Truppen).Substring(1)
+        Dim b() = (a1.Split(Chr(2)))
+        For int16 As Short = 0 To b.Count - 1
+            befehl.CommandText = "Insert Into Truppen Values ("
+            Dim hi() = b(int16).Split(Chr(1))
+            For int162 As Short = 0 To hi.Count - 1
+                ' Empty fields become 0 so the value list stays valid SQL.
+                If hi(int162) = "" Then hi(int162) = 0
+                ' Fields 1 and 12 fill the text columns name and Volk. They are quoted with
+                ' doubled apostrophes, and all other fields are inserted as written.
+                If int162 = 1 Or int162 = 12 Then
+                    befehl.CommandText &= "'" & hi(int162).Replace("'", "''") & "', "
+                Else
+                    befehl.CommandText &= hi(int162) & ", "
+                End If
+            Next
+            ' This removes the trailing ", " left by the loop.
+            befehl.CommandText = befehl.CommandText.TrimEnd(Chr(32), Chr(44)) & ");"
+            befehl.ExecuteNonQuery()
+        Next
+        datenbank.Close()
+
+        ' The first Chr(2) record of the resource is the language name and becomes the column
+        ' name.
+        langinc(My.Resources.Deutsch, System.Text.Encoding.UTF8.GetString(My.Resources.Deutsch).Substring(1).Split(Chr(2))(0))
+
+    End Sub
+
+    Private Sub langinc(ByVal text As Byte(), ByVal name As String)
+        datenbank.Open()
+        Dim befehl2 As New OleDbCommand("Create Table Sprache(ID integer identity NOT NULL PRIMARY KEY, " & name & " text);", datenbank)
+        befehl2.ExecuteNonQuery()
+
+        ' Right after the table is created this column already exists, so the failure is expected
+        ' and ignored.
+        befehl2 = New OleDbCommand("Alter Table Sprache Add " & name & " text;", datenbank)
+        Try
+            befehl2.ExecuteNonQuery()
+        Catch ex As Exception
+
+        End Try
+        Dim a1 = System.Text.Encoding.UTF8.GetString(text).Substring(1)
+        Dim b() = (a1.Split(Chr(2)))
+        ' Index 0 is skipped because it holds the language name, not a text.
+        For int16 As Short = 1 To b.Count - 1
+            ' OleDb binds "?" placeholders by position, so the parameter name has no effect.
+            befehl2 = New OleDbCommand("Insert Into Sprache ( " & name & ") values(?);", datenbank)
+            befehl2.Parameters.AddWithValue("@text", b(int16))
+            befehl2.ExecuteNonQuery()
+        Next
+        datenbank.Close()
+
+    End Sub
+    Public Sub langinc(ByVal Datei As String, ByVal name As String)
+        Beep()
+    End Sub
+
+End Class
