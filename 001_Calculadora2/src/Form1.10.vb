@@ -47,6 +47,19 @@ Partial Public Class Form1
 
     End Function
 
+    ''' <summary>
+    ''' For each of the four resources the time until the stock, growing by its hourly production,
+    ''' reaches the amount; zero when it already has. For example amount 3000, stock 1000 and 400
+    ''' an hour give 5 hours.
+    ''' </summary>
+    Private Function restim(ByVal menge() As Double, ByVal lager() As Long, ByVal produktion() As Long) As TimeSpan()
+        Dim zeiten(3) As TimeSpan
+        For i As Short = 0 To 3
+            If lager(i) < menge(i) Then zeiten(i) = New TimeSpan(0, 0, (menge(i) - lager(i)) / produktion(i) * 60 * 60)
+        Next
+        Return zeiten
+    End Function
+
     Private Function truppenbest(ByVal kos As Long(), ByVal res As Long()) As Long
         Dim kosnew() As Long = kos.Clone
         Dim anz(3) As Long

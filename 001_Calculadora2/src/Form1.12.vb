@@ -74,7 +74,7 @@ Partial Public Class Form1
         If prud = -2 Then MsgBox("Spieler schon vorhanden!") : Exit Sub
         If prud = -1 Then MsgBox("Allianzname in Welt bereits vorhanden!") : Exit Sub
         MsgBox("Allianz erfolgreich angelegt!")
-        allis.Add({ComboBox18.Text, TextBox19.Text, TextBox20.Text, TextBox26.Text, TextBox21.Text, TextBox22.Text})
+        allis.Add({ComboBox18.Text, TextBox19.Text, TextBox20.Text, TextBox26.Text, TextBox21.Text, TextBox22.Text, False})
         ComboBox13.Items.Add(TextBox21.Text & " - " & TextBox19.Text & " - " & TextBox26.Text)
         Dim temp As String = verb(1, 2)
         ComboBox12.Items.Add(TextBox21.Text & " - " & TextBox19.Text & " - " & TextBox26.Text)
@@ -279,6 +279,22 @@ Partial Public Class Form1
             panelag(False)
 
         End If
+    End Sub
+
+    ' Die Anmeldedaten des in ComboBox13 gewählten Eintrags, in der Reihenfolge von Button30.
+    Private Function anmeldung() As String
+        Dim i As Int16 = ComboBox13.SelectedIndex
+        Return "AName=" & allis(i)(1) & "&APW=" & allis(i)(2) & "&Name=" & allis(i)(4) & "&PW=" & allis(i)(5) & "&Welt=" & allis(i)(3)
+    End Function
+
+    ' Öffnet (True) oder sperrt (False) die Truppenfelder in Panel5; die Beschriftung von
+    ' Button32 entscheidet in Button32_Click, ob editiert oder hinzugefügt wird.
+    Private Sub panelag(ByVal b As Boolean)
+        For Each tb As TextBox In Panel5.Controls.OfType(Of TextBox)()
+            tb.ReadOnly = Not b
+            tb.BackColor = If(b, SystemColors.Window, Color.WhiteSmoke)
+        Next
+        Button32.Text = If(b, "Hinzufügen", "Editieren")
     End Sub
 
 End Class

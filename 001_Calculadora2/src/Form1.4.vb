@@ -247,6 +247,77 @@ Partial Public Class Form1
         Me.Label1.Text = Sprache(43)
     End Sub
 
+    ''' <summary>
+    ''' Puts the texts of the loaded language into the window. Entries are replaced in place, so a
+    ''' selection that a list had stays.
+    ''' </summary>
+    Private Sub initialize()
+        Label1.Text = Sprache(43)
+        ' The Volk order is that of Button13: Römer, Germanen, Gallier, Natur.
+        For Each liste As ComboBox In {ComboBox1, ComboBox4, ComboBox7}
+            listefuellen(liste, Sprache.GetRange(51, 4))
+        Next
+        ' Gebäude IDs 1–40 carry the names at Sprache IDs 216–255.
+        listefuellen(ComboBox9, Sprache.GetRange(215, 40))
+        ' The 30 trainable units in Truppen id order, then the special unit of table Sonder.
+        Dim einheiten As New List(Of String)
+        For i As Int16 = 0 To 29
+            einheiten.Add(Sprache(Truppen(i)(13) - 1))
+        Next
+        einheiten.Add(Sprache(60))
+        listefuellen(ComboBox10, einheiten)
+        listefuellen(AHTyp, Sprache.GetRange(57, 3))
+        ' The language columns of table Sprache, all but ID.
+        Dim spalten As New List(Of String)
+        Dim befragen As New OleDbCommand("Select * from Sprache where ID = 1", datenbank)
+        datenbank.Open()
+        Dim reader As OleDbDataReader = befragen.ExecuteReader()
+        For i As Int16 = 1 To reader.FieldCount - 1
+            spalten.Add(reader.GetName(i))
+        Next
+        datenbank.Close()
+        listefuellen(ComboBox14, spalten)
+        ComboBox14.SelectedItem = glospra
+    End Sub
+
+    Private Sub listefuellen(ByVal liste As ComboBox, ByVal texte As List(Of String))
+        For i As Int16 = 0 To texte.Count - 1
+            If i < liste.Items.Count Then liste.Items(i) = texte(i) Else liste.Items.Add(texte(i))
+        Next
+    End Sub
+
+    Private Sub vorer(ByVal werkzeug As Integer)
+        ' 0–4 are the tools of Button1–Button5; their panels lie at one place on the form.
+        Dim panels() As Panel = {Kampfsimulator, Kulturpunkterechner, WegZeitRechner, Resplan, Truppentool}
+        For i As Int16 = 0 To 4
+            panels(i).Visible = (i = werkzeug)
+        Next
+    End Sub
+
+    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
+        ' The user pastes the copied game page into the empty document (Label119).
+        WebBrowser1.Document.Body.SetAttribute("contentEditable", "true")
+    End Sub
+
+    Private Sub AnleitungToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnleitungToolStripMenuItem.Click
+        ' CalcUp downloads the manual beside the program.
+        Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "Calc2Hilfe.pdf"))
+    End Sub
+
+    Private Sub HomepageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomepageToolStripMenuItem.Click
+        Process.Start("http://calc-updates.example/")
+    End Sub
+
+    Private Sub ÜberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÜberToolStripMenuItem.Click
+        ' The product version is the one CalcUp compares with the server's.
+        MsgBox(My.Application.Info.ProductName & vbCrLf & "Version " & Application.ProductVersion, MsgBoxStyle.Information, ÜberToolStripMenuItem.Text)
+    End Sub
+
+    Private Sub UpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdatesToolStripMenuItem.Click
+        ' CalcUp compares the version of Calculadora.2.exe in its working folder with the server's.
+        Process.Start(New ProcessStartInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "CalcUp.exe")) With {.WorkingDirectory = My.Application.Info.DirectoryPath})
+    End Sub
+
     Private Sub lan(ByVal Sprech As String)
         Sprache.Clear()
         Dim befragen As OleDbCommand

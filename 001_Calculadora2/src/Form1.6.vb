@@ -287,7 +287,7 @@ Partial Public Class Form1
         Dim dattes As ADOX.Catalog
         dattes = New ADOX.CatalogClass
 
-        Dim datenquelle As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.DirectoryPath & "/Daten.mdb; Jet OLEDB:Database Password=DB_PASSWORT;"
+        Dim datenquelle As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.DirectoryPath & "/Daten.mdb; Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
 
         dattes.Create(datenquelle)
         dattes = Nothing
@@ -319,6 +319,22 @@ Partial Public Class Form1
             ' This removes the trailing ", " left by the loop.
             befehl.CommandText = befehl.CommandText.TrimEnd(Chr(32), Chr(44)) & ");"
             befehl.ExecuteNonQuery()
+        Next
+        ' Gebäude (ID, four costs, highest level) and Sonder (ID, four costs) come from resources in
+        ' the same record format.
+        befehl = New OleDbCommand("Create Table Gebäude(ID integer NOT NULL PRIMARY KEY, Holz long, Lehm long, Eisen long, Getreide long, Stufen short);", datenbank)
+        befehl.ExecuteNonQuery()
+        befehl = New OleDbCommand("Create Table Sonder(ID integer NOT NULL PRIMARY KEY, Holz long, Lehm long, Eisen long, Getreide long);", datenbank)
+        befehl.ExecuteNonQuery()
+        For Each tabelle As KeyValuePair(Of String, Byte()) In {New KeyValuePair(Of String, Byte())("Gebäude", My.Resources.Gebaude), New KeyValuePair(Of String, Byte())("Sonder", My.Resources.Sonder)}
+            For Each satz As String In System.Text.Encoding.UTF8.GetString(tabelle.Value).Substring(1).Split(Chr(2))
+                Dim felder() As String = satz.Split(Chr(1))
+                befehl = New OleDbCommand("Insert Into " & tabelle.Key & " Values (" & String.Join(", ", Enumerable.Repeat("?", felder.Count)) & ");", datenbank)
+                For Each feld As String In felder
+                    befehl.Parameters.AddWithValue("?", CLng(feld))
+                Next
+                befehl.ExecuteNonQuery()
+            Next
         Next
         datenbank.Close()
 
