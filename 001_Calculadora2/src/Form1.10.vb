@@ -139,6 +139,8 @@ Partial Public Class Form1
 
     Private Sub ComboBox8_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox8.SelectedIndexChanged
         'neues dorf angeklickt
+        ' Mono raises this event with no selection when the selected item is removed.
+        If ComboBox8.SelectedItem Is Nothing Then Exit Sub
         NumericUpDown9.Value = resdorf.Item(ComboBox8.SelectedItem)(0)
         NumericUpDown10.Value = resdorf.Item(ComboBox8.SelectedItem)(1)
         NumericUpDown11.Value = resdorf.Item(ComboBox8.SelectedItem)(2)

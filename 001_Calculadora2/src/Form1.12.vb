@@ -204,8 +204,9 @@ Partial Public Class Form1
         Dim ags As String = verb(allis(ComboBox12.SelectedIndex)(0), abc)
         If ags = "1" Then
             MsgBox("Spieler erfolgreich gelöscht!")
-            ' ComboBox13 must go first, because its index is read from ComboBox12, and removing
-            ' the ComboBox12 item changes SelectedIndex.
+            ' allis and ComboBox13 must go first, because their index is read from ComboBox12,
+            ' and removing the ComboBox12 item changes SelectedIndex.
+            allis.RemoveAt(ComboBox12.SelectedIndex)
             ComboBox13.Items.RemoveAt(ComboBox12.SelectedIndex)
             ComboBox12.Items.RemoveAt(ComboBox12.SelectedIndex)
         Else : MsgBox(ags)
@@ -226,6 +227,7 @@ Partial Public Class Form1
 
     End Sub
     Private Sub aktual()
+        DataGridView2.Rows.Clear()
         For i As Int16 = 0 To trupinfs.count - 1
             ' The array gets ColumnCount + 1 slots, one more than the grid has columns.
             Dim st(DataGridView2.ColumnCount) As Object

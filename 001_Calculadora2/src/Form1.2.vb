@@ -71,6 +71,13 @@ Partial Public Class Form1
         For Each zeile As List(Of Object) In ermittler("Select * from Gebäude order by ID", 2)
             gebs.Add(zeile.ConvertAll(Function(x) CInt(x)).ToArray)
         Next
+        ' Counts and levels typed into the Kampfsimulator reach the selected sets.
+        For i As Int16 = 1 To 10
+            AddHandler GroupBox1.Controls("AnAnz" & i).TextChanged, AddressOf AnAnz_TextChanged
+            AddHandler GroupBox1.Controls("AnL" & i).TextChanged, AddressOf AnAnz_TextChanged
+            AddHandler GroupBox2.Controls("VerAnz" & i).TextChanged, AddressOf AnAnz_TextChanged
+            AddHandler GroupBox2.Controls("VerL" & i).TextChanged, AddressOf AnAnz_TextChanged
+        Next
         xmlred()
         If glospra = "" Then glospra = "Deutsch"
         aktlang = glospra
@@ -96,7 +103,15 @@ Partial Public Class Form1
             Button12_Click(Button12, System.EventArgs.Empty)
             deffer(ComboBox5.SelectedItem).angeg(0) = True
         Else
+            ' aktdeffer is not saved: the village saved as attacked is the current defender again.
+            For Each satz As KeyValuePair(Of String, kampfsatz) In deffer
+                If satz.Value.angeg(0) Then
+                    aktdeffer.Add(satz.Key, satz.Value)
+                    ComboBox5.Items.Add(satz.Key)
+                End If
+            Next
             ComboBox3.SelectedIndex = 0
+            If aktdeffer.Count = 0 Then Button12_Click(Button12, System.EventArgs.Empty) Else ComboBox5.SelectedIndex = 0
         End If
         If kultdorf.Count = 0 Then
             Button9_Click(Button9, System.EventArgs.Empty)

@@ -50,14 +50,14 @@ Partial Public Class Form1
                 ' The existing element must already carry all eight attributes, because Item
                 ' returns Nothing for a missing one.
                 e = xn.Item(idler(offer.ElementAt(i).Key, True))
-                e.Attributes.Item("angeg").Value = ""
-                e.Attributes.Item("angreifer").Value = "True"
-                e.Attributes.Item("art").Value = offer.ElementAt(i).Value.art(0)
-                e.Attributes.Item("ew").Value = offer.ElementAt(i).Value.ew(0)
-                e.Attributes.Item("Gold").Value = offer.ElementAt(i).Value.Gold(0)
-                e.Attributes.Item("Held").Value = offer.ElementAt(i).Value.Held(0) & ChrW(2) & offer.ElementAt(i).Value.Held(1) & ChrW(2) & offer.ElementAt(i).Value.Held(2)
-                e.Attributes.Item("Anzahl").Value = txte
-                e.Attributes.Item("Stufe").Value = txtx
+                e.Attributes("angeg").Value = ""
+                e.Attributes("angreifer").Value = "True"
+                e.Attributes("art").Value = offer.ElementAt(i).Value.art(0)
+                e.Attributes("ew").Value = offer.ElementAt(i).Value.ew(0)
+                e.Attributes("Gold").Value = offer.ElementAt(i).Value.Gold(0)
+                e.Attributes("Held").Value = offer.ElementAt(i).Value.Held(0) & ChrW(2) & offer.ElementAt(i).Value.Held(1) & ChrW(2) & offer.ElementAt(i).Value.Held(2)
+                e.Attributes("Anzahl").Value = txte
+                e.Attributes("Stufe").Value = txtx
             End If
         Next
 
@@ -80,14 +80,14 @@ Partial Public Class Form1
                 xn.AppendChild(e)
             Else
                 e = xn.Item(idler(deffer.ElementAt(i).Key, True))
-                e.Attributes.Item("angeg").Value = deffer.ElementAt(i).Value.angeg(0)
-                e.Attributes.Item("angreifer").Value = "False"
-                e.Attributes.Item("art").Value = deffer.ElementAt(i).Value.art(0)
-                e.Attributes.Item("ew").Value = ""
-                e.Attributes.Item("Gold").Value = deffer.ElementAt(i).Value.Gold(0)
-                e.Attributes.Item("Held").Value = deffer.ElementAt(i).Value.Held(0) & ChrW(2) & deffer.ElementAt(i).Value.Held(1) & ChrW(2) & deffer.ElementAt(i).Value.Held(2)
-                e.Attributes.Item("Anzahl").Value = txte
-                e.Attributes.Item("Stufe").Value = txtx
+                e.Attributes("angeg").Value = deffer.ElementAt(i).Value.angeg(0)
+                e.Attributes("angreifer").Value = "False"
+                e.Attributes("art").Value = deffer.ElementAt(i).Value.art(0)
+                e.Attributes("ew").Value = ""
+                e.Attributes("Gold").Value = deffer.ElementAt(i).Value.Gold(0)
+                e.Attributes("Held").Value = deffer.ElementAt(i).Value.Held(0) & ChrW(2) & deffer.ElementAt(i).Value.Held(1) & ChrW(2) & deffer.ElementAt(i).Value.Held(2)
+                e.Attributes("Anzahl").Value = txte
+                e.Attributes("Stufe").Value = txtx
             End If
         Next
 
@@ -102,8 +102,8 @@ Partial Public Class Form1
             xn.AppendChild(e)
         End If
         root = xn.Item("Start")
-        root.Attributes.Item("Sprache").Value = glospra
-        root.Attributes.Item("Beginn").Value = ToolStripComboBox1.SelectedIndex
+        root.Attributes("Sprache").Value = glospra
+        root.Attributes("Beginn").Value = ToolStripComboBox1.SelectedIndex
 
         xn = doc.SelectSingleNode("/Calculadora/Kultur[1]")
         For i As Integer = xn.ChildNodes.Count - 1 To 0 Step -1
@@ -129,7 +129,7 @@ Partial Public Class Form1
                     e = xn.ChildNodes.Item(i) : txtx = ""
                     For ii As Int16 = 0 To kultdorf.ElementAt(i).Value.Count - 1
                         txtx &= kultdorf.ElementAt(i).Value(ii) & ChrW(2)
-                    Next : txtx = txtx.TrimEnd(ChrW(2)) : e.Attributes.Item("Anzahl").Value = txtx
+                    Next : txtx = txtx.TrimEnd(ChrW(2)) : e.Attributes("Anzahl").Value = txtx
                 End If
             Next
         End If
@@ -141,7 +141,7 @@ Partial Public Class Form1
             xn.AppendChild(root)
         Else
             root = xn.Item("CurKoords")
-            root.Attributes.Item("Koord").Value = TextBox6.Text & ChrW(2) & TextBox7.Text & ChrW(2) & TextBox8.Text & ChrW(2) & TextBox9.Text & ChrW(2)
+            root.Attributes("Koord").Value = TextBox6.Text & ChrW(2) & TextBox7.Text & ChrW(2) & TextBox8.Text & ChrW(2) & TextBox9.Text & ChrW(2)
         End If
 
         xn = doc.SelectSingleNode("/Calculadora/Ressie[1]")

@@ -29,6 +29,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
+        ' Mono raises this event with no selection when the selected item is removed.
+        If ComboBox6.SelectedItem Is Nothing Then Exit Sub
         TextBox5.Text = ComboBox6.SelectedItem
         bearb = True
         Dim ud As NumericUpDown
