@@ -12,8 +12,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' With parsen set, the values are joined with trenner and the leading separator is cut off, so
-    ''' {1, 2, 3} with "," gives "1,2,3". That path needs at least one element. Otherwise only
-    ''' was(0) is split.
+    ''' {1, 2, 3} with "," gives "1,2,3", and no values give "". Otherwise only was(0) is split.
     ''' </summary>
     Private Function arrayparse(ByVal was() As Object, ByVal trenner As Char, ByVal parsen As Boolean) As String()
         Dim wasl As New List(Of String)
@@ -22,7 +21,7 @@ Partial Public Class Form1
             For int16 As Short = 0 To was.Count - 1
                 wasl(0) &= trenner & was(int16)
             Next
-            wasl(0) = wasl(0).Substring(1)
+            If was.Count > 0 Then wasl(0) = wasl(0).Substring(1)
         Else
             wasl = was(0).Split(trenner).ToList
         End If
