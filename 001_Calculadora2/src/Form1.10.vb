@@ -109,7 +109,7 @@ Partial Public Class Form1
                 ' Each level's cost is rounded to the nearest multiple of 5 before it is
                 ' subtracted. For example, 1238 becomes 1235 + Round(3/5)*5 = 1240, and 1237
                 ' becomes 1235.
-                resstand(i) -= (kos(i) * growth ^ ust) \ 5 * 5 + Math.Round((kos(i) * growth ^ ust Mod 5) / 5) * 5
+                resstand(i) -= ((kos(i) * growth ^ ust) \ 5) * 5 + Math.Round((kos(i) * growth ^ ust Mod 5) / 5) * 5
             Next
             If resstand(0) <= 0 Or resstand(1) <= 0 Or resstand(2) <= 0 Or resstand(3) <= 0 Then Exit While
             ust += 1
@@ -205,7 +205,7 @@ Partial Public Class Form1
                 ' Level 1 keeps the base cost. For example, a base of 100 at level 3 with growth
                 ' 1.28 gives 163.84, which is stored in the Long as 164 and then rounded to 165.
                 reskosten(zaehl) *= growth ^ (NumericUpDown17.Value - 1)
-                reskosten(zaehl) = (reskosten(zaehl) \ 5 * 5) + (Math.Round((reskosten(zaehl) Mod 5) / 5) * 5)
+                reskosten(zaehl) = ((reskosten(zaehl) \ 5) * 5) + (Math.Round((reskosten(zaehl) Mod 5) / 5) * 5)
                 If ComboBox9.SelectedIndex = 39 Then
                     ' And binds tighter than Or. A cost above 1000000 is capped, and at level 100
                     ' the first three resources are set to 1000000.

@@ -234,9 +234,9 @@ Partial Public Class Form1
         For i As Short = 0 To 3
             ' Each cost is scaled by multi to the power of the level and then rounded to the
             ' nearest multiple of 5. For example, base 100 at level 2 with 1.28 gives 163.84,
-            ' which is stored as 164 in the Long. 164 \ 5 * 5 is 160, and Round(4 / 5) * 5 adds 5,
+            ' which is stored as 164 in the Long. (164 \ 5) * 5 is 160, and Round(4 / 5) * 5 adds 5,
             ' so the result is 165. A remainder of 1 or 2 rounds down and 3 or 4 rounds up.
-            kosten(i) *= multi ^ stufe : kosten(i) = kosten(i) \ 5 * 5 + Math.Round((kosten(i) Mod 5) / 5) * 5
+            kosten(i) *= multi ^ stufe : kosten(i) = (kosten(i) \ 5) * 5 + Math.Round((kosten(i) Mod 5) / 5) * 5
             ' Any cost above 1,000,000 is capped at 1,000,000. At level 100, the first three costs
             ' are set to 1,000,000 whatever they were.
             If kosten(i) > 1000000 Or (i < 3 And stufe = 100) Then kosten(i) = 1000000

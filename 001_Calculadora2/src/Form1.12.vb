@@ -94,6 +94,7 @@ Partial Public Class Form1
             response = req.GetResponse
             sr = New StreamReader(response.GetResponseStream)
             verb = sr.ReadToEnd
+            response.Close()
         Catch er As Net.WebException
             If er.Message.Contains("404") Then Return -3
             Return -4

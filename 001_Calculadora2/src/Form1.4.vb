@@ -160,7 +160,7 @@ Partial Public Class Form1
 
         Dim werte2 As Integer
 
-        werte2 = (Schaden1 * Math.Round((((W2 * 20 * W4 ^ NumericUpDown_4.Value) / (W1 * 35 * ENM ^ NumericUpDown_3.Value)) ^ 1.5) * W1))
+        werte2 = (Schaden1 * Math.Round((((W2 * 20 * W4 ^ NumericUpDown_4.Value) / (angriffe * 35 * ENM ^ NumericUpDown_3.Value)) ^ 1.5) * angriffe))
         ' One attack is added when the losses reach the count or the defender outweighs that many
         ' attackers. For 29 attackers, 1000 against 29*35 = 1015 adds none.
         If werte2 >= angriffe Or W2 * 20 * W4 ^ NumericUpDown_4.Value > angriffe * 35 * ENM ^ NumericUpDown_3.Value Then angriffe += 1
@@ -301,11 +301,16 @@ Partial Public Class Form1
 
     Private Sub AnleitungToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnleitungToolStripMenuItem.Click
         ' CalcUp downloads the manual beside the program.
-        Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "Calc2Hilfe.pdf"))
+        oeffnen(IO.Path.Combine(My.Application.Info.DirectoryPath, "Calc2Hilfe.pdf"))
     End Sub
 
     Private Sub HomepageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomepageToolStripMenuItem.Click
-        Process.Start("http://calc-updates.example/")
+        oeffnen("http://calc-updates.example/")
+    End Sub
+
+    Private Sub oeffnen(ByVal ziel As String)
+        ' Mono's shell execute does not hand documents and web addresses to the desktop; xdg-open does.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & ziel & """") Else Process.Start(ziel)
     End Sub
 
     Private Sub ÜberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÜberToolStripMenuItem.Click

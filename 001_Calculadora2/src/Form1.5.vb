@@ -124,9 +124,7 @@ Partial Public Class Form1
                         txtx &= kultdorf.ElementAt(i).Value(ii) & ChrW(2)
                     Next : txtx = txtx.TrimEnd(ChrW(2)) : e.Attributes.Append(xmlatr(doc, "Anzahl", txtx)) : xn.AppendChild(e)
                 Else
-                    ' This updates the child at position i, not the one found by name, so the
-                    ' children of Kultur must be in the same order as kultdorf.
-                    e = xn.ChildNodes.Item(i) : txtx = ""
+                    e = xn.Item(idler(kultdorf.ElementAt(i).Key, True)) : txtx = ""
                     For ii As Int16 = 0 To kultdorf.ElementAt(i).Value.Count - 1
                         txtx &= kultdorf.ElementAt(i).Value(ii) & ChrW(2)
                     Next : txtx = txtx.TrimEnd(ChrW(2)) : e.Attributes("Anzahl").Value = txtx
@@ -168,7 +166,7 @@ Partial Public Class Form1
         ' from memory as well as from the file. The loop runs backwards so RemoveAt does not shift
         ' entries not yet checked.
         For i As Int16 = allis.Count - 1 To 0 Step -1
-            If allis(i)(6) Then allis.RemoveAt(i)
+            If allis(i)(6) Then allis.RemoveAt(i) : ComboBox13.Items.RemoveAt(i)
         Next
         For i As Int16 = xn.ChildNodes.Count - 1 To 0 Step -1
             If Not ComboBox13.Items.Contains(idler(xn.ChildNodes.Item(i).Name, False)) Then xn.RemoveChild(xn.ChildNodes.Item(i))

@@ -65,7 +65,6 @@ Partial Public Class Form1
         ' Removing the last village creates a blank replacement, so kultdorf is never left empty.
         If kultdorf.Count = 0 Then
             Button9_Click(Button9, System.EventArgs.Empty)
-            bearb = True
             Dim ud As NumericUpDown
             For index As Int32 = 1 To 20
                 ud = Kulturpunkterechner.Controls.Item("K" & index)
@@ -279,7 +278,6 @@ schluss:
         kultdorf.Clear()
         ComboBox6.Items.Clear()
         Button9_Click(Button9, System.EventArgs.Empty)
-        bearb = True
         Dim ud As NumericUpDown
         For index As Int32 = 1 To 20
             ud = Kulturpunkterechner.Controls.Item("K" & index)

@@ -42,16 +42,18 @@ Public Class Form1
         End Try
     End Function
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Mono's progress window for DownloadFile fails in its constructor, so it shows on Windows only.
+        Dim fenster As Boolean = Environment.OSVersion.Platform <> PlatformID.Unix
         Try
             If My.Computer.FileSystem.FileExists("Trav-Kart.exe") = True Then
                 My.Computer.FileSystem.DeleteFile("Trav-Kart.exe")
             End If
-            My.Computer.Network.DownloadFile("http://calc-updates.example/Programms/Calc2/Calculadora.2.exe", "Calculadora.2.exe", "", "", True, 500, True, UICancelOption.ThrowException)
+            My.Computer.Network.DownloadFile("http://calc-updates.example/Programms/Calc2/Calculadora.2.exe", "Calculadora.2.exe", "", "", fenster, 500, True, UICancelOption.ThrowException)
             Label7.Text = "Erfolgreich!"
             If My.Computer.FileSystem.FileExists("Calc2Hilfe.pdf") = True Then
                 My.Computer.FileSystem.DeleteFile("Calc2Hilfe.pdf")
             End If
-            My.Computer.Network.DownloadFile("http://calc-updates.example/Programms/Calc2/Calc2Hilfe.pdf", "Calc2Hilfe.pdf", "", "", True, 500, True, UICancelOption.ThrowException)
+            My.Computer.Network.DownloadFile("http://calc-updates.example/Programms/Calc2/Calc2Hilfe.pdf", "Calc2Hilfe.pdf", "", "", fenster, 500, True, UICancelOption.ThrowException)
             Label9.Text = "Erfolgreich!"
             Label7.Text = Label9.Text
             Button1.Text = "Schließen"

@@ -23,6 +23,7 @@ Friend Module Hilfen
         End If
         Environment.CurrentDirectory = ordner
         Meldungen.Clear() : Antwort = 0
+        OeffnerEinrichten()
         If Wecker Is Nothing Then Wecker = New Timer With {.Interval = 50} : Wecker.Start()
         Dim f As New Form1
         f.Show()
@@ -49,6 +50,35 @@ Friend Module Hilfen
         feld.Text = text
         Aufruf(f, handler, feld, EventArgs.Empty)
     End Sub
+
+    ''' <summary>Folder of a stand-in xdg-open that notes each call's arguments as a line of geoeffnet.txt.</summary>
+    Private ReadOnly Oeffner As String = Path.Combine(Path.GetTempPath(), "calc2test", "xdg-open-" & Diagnostics.Process.GetCurrentProcess.Id)
+
+    ''' <summary>
+    ''' Puts the stand-in first on PATH before anything is opened: Mono hands documents and addresses to the
+    ''' xdg-open it finds there and stops looking once it found none. Each Starten puts it first again and
+    ''' empties the note.
+    ''' </summary>
+    Private Sub OeffnerEinrichten()
+        Dim skript As String = Path.Combine(Oeffner, "xdg-open")
+        If Not File.Exists(skript) Then
+            Directory.CreateDirectory(Oeffner)
+            File.WriteAllText(skript, "#!/bin/sh" & vbLf & "printf '%s\n' ""$*"" >> """ & Path.Combine(Oeffner, "geoeffnet.txt") & """" & vbLf)
+            Diagnostics.Process.Start("chmod", "+x """ & skript & """").WaitForExit()
+        End If
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(Oeffner & ":") Then Environment.SetEnvironmentVariable("PATH", Oeffner & ":" & Environment.GetEnvironmentVariable("PATH"))
+        File.Delete(Path.Combine(Oeffner, "geoeffnet.txt"))
+    End Sub
+
+    ''' <summary>What xdg-open was given since Starten, a line per call; waits up to 5 s for the first call.</summary>
+    Friend Function Geoeffnet() As String
+        Dim notiz As String = Path.Combine(Oeffner, "geoeffnet.txt")
+        For i As Integer = 1 To 100
+            If File.Exists(notiz) Then Return File.ReadAllText(notiz)
+            Threading.Thread.Sleep(50)
+        Next
+        Return ""
+    End Function
 
     Private Sub Wecker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Wecker.Tick
         For Each fenster As Form In Application.OpenForms.Cast(Of Form).ToList
