@@ -13,6 +13,7 @@ Imports System.Text
 Imports System.Threading
 
 Public Class Server
+    Inherits HttpStandIn
     Private Class Allianz
         Public Name, Welt, Passwort As String
         Public Mitglieder As New Dictionary(Of String, Spieler)
@@ -23,127 +24,51 @@ Public Class Server
     End Class
 
     Private ReadOnly serverPasswort As String
-    Private ReadOnly listener As TcpListener
-    Private annehmer As Thread
     Private ReadOnly allianzen As New List(Of Allianz)
 
     ' password is what Modus=3 expects in aut; port 0 lets the system pick a free port.
     Public Sub New(ByVal password As String, ByVal port As Integer)
+        MyBase.New(port)
         serverPasswort = password
-        listener = New TcpListener(IPAddress.Loopback, port)
     End Sub
 
-    Public ReadOnly Property Port As Integer
-        Get
-            Return CType(listener.LocalEndpoint, IPEndPoint).Port
-        End Get
-    End Property
-
-    Public Sub Start()
-        listener.Start()
-        annehmer = New Thread(AddressOf Annehmen)
-        annehmer.IsBackground = True
-        annehmer.Start()
-    End Sub
-
-    Public Sub [Stop]()
-        listener.Stop()
-        annehmer.Join()
-    End Sub
-
-    Private Sub Annehmen()
-        Do
-            Dim client As TcpClient
-            Try
-                client = listener.AcceptTcpClient()
-            Catch ex As SocketException
-                Exit Do ' Stop() closed the listener
-            Catch ex As ObjectDisposedException
-                Exit Do
-            End Try
-            ThreadPool.QueueUserWorkItem(AddressOf Bearbeiten, client)
-        Loop
-    End Sub
-
-    ' One request per connection, answered with Connection: close.
-    Private Sub Bearbeiten(ByVal o As Object)
-        Dim client As TcpClient = o
-        Try
-            Using client
-                Dim ns As NetworkStream = client.GetStream()
-                Dim kopf As String = KopfLesen(ns)
-                If kopf Is Nothing Then Exit Sub
-                Dim zeilen() As String = kopf.Split({vbCrLf}, StringSplitOptions.None)
-                ' Request line: Methode Ziel Version; the target is either /pfad or http://host/pfad.
-                Dim teile() As String = zeilen(0).Split(" "c)
-                If teile.Length <> 3 OrElse Pfad(teile(1)) <> "/Truppen/Calculadora.php" Then
-                    Senden(ns, "404 Not Found", "Not Found")
-                    Exit Sub
-                End If
-                Dim laenge As Integer = 0
-                Dim weiter As Boolean = False
-                For Each z As String In zeilen.Skip(1)
-                    Dim k As Integer = z.IndexOf(":"c)
-                    If k < 0 Then Continue For
-                    Dim name As String = z.Substring(0, k).Trim().ToLowerInvariant()
-                    Dim wert As String = z.Substring(k + 1).Trim()
-                    If name = "content-length" Then laenge = CInt(wert)
-                    If name = "expect" AndAlso wert.ToLowerInvariant() = "100-continue" Then weiter = True
-                Next
-                If weiter Then
-                    Dim w() As Byte = Encoding.ASCII.GetBytes("HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
-                    ns.Write(w, 0, w.Length)
-                End If
-                Dim rumpf(laenge - 1) As Byte
-                Dim gelesen As Integer = 0
-                Do While gelesen < laenge
-                    Dim n As Integer = ns.Read(rumpf, gelesen, laenge - gelesen)
-                    If n = 0 Then Exit Sub
-                    gelesen += n
-                Loop
-                Dim antwort As String
-                SyncLock allianzen
-                    antwort = Ausfuehren(Formular(Encoding.UTF8.GetString(rumpf)))
-                End SyncLock
-                Senden(ns, "200 OK", antwort)
-            End Using
-        Catch ex As Exception
-            Console.Error.WriteLine(ex)
-        End Try
-    End Sub
-
-    ' Reads up to the empty line that ends the header; Nothing when the connection ends first.
-    Private Shared Function KopfLesen(ByVal ns As NetworkStream) As String
-        Dim ms As New MemoryStream
-        Do
-            Dim b As Integer = ns.ReadByte()
-            If b < 0 Then Return Nothing
-            ms.WriteByte(CByte(b))
-            If ms.Length >= 4 Then
-                Dim a() As Byte = ms.GetBuffer()
-                Dim n As Integer = CInt(ms.Length)
-                If a(n - 4) = 13 AndAlso a(n - 3) = 10 AndAlso a(n - 2) = 13 AndAlso a(n - 1) = 10 Then
-                    Return Encoding.UTF8.GetString(a, 0, n)
-                End If
-            End If
-        Loop
-    End Function
-
-    ' Path of the target without scheme, host and query.
-    Private Shared Function Pfad(ByVal ziel As String) As String
-        Dim i As Integer = ziel.IndexOf("://")
-        If i >= 0 Then
-            Dim j As Integer = ziel.IndexOf("/"c, i + 3)
-            ziel = If(j < 0, "/", ziel.Substring(j))
+    Protected Overrides Sub Bearbeiten(ByVal ns As NetworkStream, ByVal kopf As String)
+        Dim zeilen() As String = kopf.Split({vbCrLf}, StringSplitOptions.None)
+        ' Request line: Methode Ziel Version; the target is either /pfad or http://host/pfad.
+        Dim teile() As String = zeilen(0).Split(" "c)
+        If teile.Length <> 3 OrElse Pfad(teile(1)) <> "/Truppen/Calculadora.php" Then
+            Senden(ns, "404 Not Found", "Not Found")
+            Exit Sub
         End If
-        Dim q As Integer = ziel.IndexOf("?"c)
-        If q >= 0 Then ziel = ziel.Substring(0, q)
-        Return ziel
-    End Function
+        Dim laenge As Integer = 0
+        Dim weiter As Boolean = False
+        For Each z As String In zeilen.Skip(1)
+            Dim k As Integer = z.IndexOf(":"c)
+            If k < 0 Then Continue For
+            Dim name As String = z.Substring(0, k).Trim().ToLowerInvariant()
+            Dim wert As String = z.Substring(k + 1).Trim()
+            If name = "content-length" Then laenge = CInt(wert)
+            If name = "expect" AndAlso wert.ToLowerInvariant() = "100-continue" Then weiter = True
+        Next
+        If weiter Then
+            Dim w() As Byte = Encoding.ASCII.GetBytes("HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
+            ns.Write(w, 0, w.Length)
+        End If
+        Dim rumpf(laenge - 1) As Byte
+        Dim gelesen As Integer = 0
+        Do While gelesen < laenge
+            Dim n As Integer = ns.Read(rumpf, gelesen, laenge - gelesen)
+            If n = 0 Then Exit Sub
+            gelesen += n
+        Loop
+        Dim antwort As String
+        SyncLock allianzen
+            antwort = Ausfuehren(Formular(Encoding.UTF8.GetString(rumpf)))
+        End SyncLock
+        Senden(ns, "200 OK", antwort)
+    End Sub
 
-    ' No Content-Length: the body ends when the connection closes. verb() never closes its
-    ' responses, and Mono only frees the connection of such a response when the body ends with the
-    ' connection; with Content-Length the third request to the same server waits until timeout.
+    ' The body ends when the connection closes (Connection: close).
     Private Shared Sub Senden(ByVal ns As NetworkStream, ByVal status As String, ByVal text As String)
         Dim rumpf() As Byte = Encoding.UTF8.GetBytes(text)
         Dim kopf() As Byte = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Type: text/plain; charset=utf-8" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
