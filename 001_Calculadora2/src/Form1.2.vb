@@ -120,6 +120,9 @@ Partial Public Class Form1
         End If
         ComboBox6.SelectedIndex = 0
         If resdorf.Count = 0 Then Button23_Click(Button23, System.EventArgs.Empty) Else ComboBox8.SelectedIndex = 0
+        ' The Weg-Zeit-Rechner and the Ressourcen-Planer read their lists as chosen; the building
+        ' is chosen last, so its costs show in the planer's default mode.
+        ComboBox7.SelectedIndex = 0 : ComboBox10.SelectedIndex = 0 : ComboBox9.SelectedIndex = 0
         If ComboBox13.Items.Count > 0 Then ComboBox13.SelectedIndex = 0 : ComboBox12.SelectedIndex = 0
         stoppa = True
 

@@ -199,13 +199,13 @@ Partial Public Class Form1
         Dim minLCP As Int32
 
         ' For W2=10 and rLML=0, (100+10+5)/8 = 14.375, stored as 14. Each rLML step multiplies by
-        ' 0.098.
-        minLCP = (((W2 ^ 2 + W2 + 5) * (0.098 ^ rLML)) / 8)
+        ' 0.98.
+        minLCP = (((W2 ^ 2 + W2 + 5) * (0.98 ^ rLML)) / 8)
 
         If rLCP > 0 Then
             ' This inverts the minLCP formula: at rLML 0, 8*rLCP-4.75 = (L+0.5)^2. rLCP=14 gives
             ' sqrt(107.25)-0.5 = 9.86, stored as 10. Level stays 0 when rLCP is 0.
-            Level = System.Math.Sqrt(-4.75 + (rLCP * (8 / 0.098 ^ rLML))) - 0.5
+            Level = System.Math.Sqrt(-4.75 + (rLCP * (8 / 0.98 ^ rLML))) - 0.5
         End If
         Me.ToolStripProgressBar1.Value = 50
         Application.DoEvents()

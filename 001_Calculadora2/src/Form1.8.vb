@@ -94,8 +94,7 @@ Partial Public Class Form1
             If m.Min > 30 Then
                 Dim Verdopplung As Boolean
                 Dim Rechenzeitverdopplung As String
-                ' Tries bonus levels 0 to 20. Here each level adds the full base speed (factor 1 +
-                ' n), not the 10% steps used on the first tab.
+                ' Tries bonus levels 0 to 20, each adding 10% as on the first tab.
                 For n As Integer = 0 To 20
                     Verdopplung = False
                     Rechenzeitverdopplung = ""
@@ -107,7 +106,7 @@ Partial Public Class Form1
                             fast *= 2
                         End If
                         Dim dauer As Double
-                        dauer = 30 / fast + (m.Min - 30) / (fast * (1 + n))
+                        dauer = 30 / fast + (m.Min - 30) / (fast * (1 + n * 0.1))
                         Dim sdt As New TimeSpan(0, 0, CInt(dauer * 60 * 60))
                         ' The tolerance is in seconds and both ends count. A target of 3600 with
                         ' tolerance 60 matches 3540 to 3660.

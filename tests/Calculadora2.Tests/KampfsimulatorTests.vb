@@ -1,9 +1,9 @@
 Public Class KampfsimulatorTests
     ' 100 Legionäre L10 (40 Inf.), 10 Equites Caesaris (180 Kav.): offi 4642, offa 1800. Verteidiger (angegriffen):
-    ' 50 Legionäre L5 (35/50); Dorf1 (Germanen): 20 Speerkämpfer (35/60). deffii/deffia summieren weiter:
-    ' nvert = ((1884*4642+2693*1800)/6442+42+2*5^2)*1,03^10 + (2584*4642+3893*1800)/6442+92 = 6002,8, *4^0,2 = 7920,8.
-    ' e = 1,5-0,08*log10(0,18) = 1,5596. Raubzug: x = 100*(6442/7920,8)^e = 72,45, proV = x/(x+100) = 0,4201.
-    ' Angriff: proA = 1, proV = (6442/7920,8)^e = 0,7245.
+    ' 50 Legionäre L5 (35/50); Dorf1 (Germanen): 20 Speerkämpfer (35/60), jeder Verteidiger für sich:
+    ' nvert = ((1885*4642+2693*1800)/6442+42+2*5^2)*1,03^10 + (700*4642+1200*1800)/6442+92 = 3892,0, *4^0,2 = 5135,5.
+    ' e = 1,5-0,08*log10(0,18) = 1,5596. Raubzug: x = 100*(5135,5/6442)^e = 70,22, proA = x/(x+100) = 0,4125.
+    ' Angriff: proA = (5135,5/6442)^e = 0,7022, proV = 1.
     <Fact>
     Public Sub Kampf()
         Dim f = Starten()
@@ -11,10 +11,10 @@ Public Class KampfsimulatorTests
         f.Button11.PerformClick() : f.ComboBox4.SelectedIndex = 1 : f.VerAnz2.Text = "20" : f.Button12.PerformClick()
         f.NumericUpDown7.Value = 10 : f.NumericUpDown3.Value = 5 : f.Textbox2.Value = 400 : f.Textbox6_1.Value = 100
         f.Button13.PerformClick()
-        Assert.Equal({"58", "6", "8"}, {f.AnV1.Text, f.AnV6.Text, f.VerV2.Text})
+        Assert.Equal({"41", "4", "12"}, {f.AnV1.Text, f.AnV6.Text, f.VerV2.Text})
         f.RadioButton2.Checked = True
         f.Button13.PerformClick()
-        Assert.Equal({"100", "10", "14"}, {f.AnV1.Text, f.AnV6.Text, f.VerV2.Text})
+        Assert.Equal({"70", "7", "20"}, {f.AnV1.Text, f.AnV6.Text, f.VerV2.Text})
         Assert.Equal(f.Sprache(50), f.ToolStripStatusLabel1.Text)
         Assert.Empty(Meldungen)
         Schliessen(f)
@@ -22,6 +22,24 @@ Public Class KampfsimulatorTests
 
     ' Gallier: 100 Phalanx L2 (1545), 40 Schwertkämpfer (2600): 4145. 10 Legionäre L1: 355+42 = 397.
     ' Raubzug: x = 100*(397/4145)^(1,5-0,08*log10(0,15)) = 2,54, proA = x/(x+100) = 0,0248.
+    ' Römer 500 Legionäre L5, 300 Prätorianer L10, 100 Equites Caesaris: offi 31991, offa 18000. Germanen 400 Keulenschwinger,
+    ' 600 Speerkämpfer L3: (29959*31991+39645*18000)/49991+42+2*5^2 = 33538,6, *1,02^10*2^0,2 = 46962. Ein zweiter
+    ' Verteidiger ohne Truppen bringt nur seine 42+2*5^2, *2^0,2 = 106.
+    ''' <summary>A second current defender without troops adds no troops of the first once more.</summary>
+    <Fact>
+    Public Sub LeererZweiterVerteidiger()
+        Dim f = Starten()
+        f.AnAnz1.Text = "500" : f.AnL1.Text = "5" : f.AnAnz2.Text = "300" : f.AnL2.Text = "10" : f.AnAnz6.Text = "100" : f.Textbox2.Value = 800
+        f.ComboBox4.SelectedIndex = 1 : f.VerAnz1.Text = "400" : f.VerAnz2.Text = "600" : f.VerL2.Text = "3" : f.Textbox6_1.Value = 400
+        f.NumericUpDown7.Value = 10 : f.NumericUpDown3.Value = 5 : f.RadioButton2.Checked = True
+        f.Button13.PerformClick()
+        Dim einer = Feld(f, "deffp")
+        f.Button11.PerformClick() : f.Button12.PerformClick()
+        f.Button13.PerformClick()
+        Assert.Equal({46962L, 47068L}, {einer, Feld(f, "deffp")})
+        Schliessen(f)
+    End Sub
+
     <Fact>
     Public Sub Statistik()
         Dim f = Starten()

@@ -21,6 +21,9 @@ Public Class RechnerTests
         Assert.Equal(S(127) & vbCrLf & vbCrLf & S(128) & "5" & S(129) & "14" & S(130), Klick(f, f.Button15, f.TextBox64))
         f.NumericUpDown_02.Value = 0
         Assert.Equal(S(124) & "5" & S(125), Klick(f, f.Button15, f.TextBox64))
+        ' Waffenlevel 10: 0,98^10 = 0,817; 115*0,817/8 = 11,7 und Wurzel(14*8/0,817-4,75)-0,5 = 11,0.
+        f.NumericUpDown_02.Value = 10 : f.NumericUpDown_01.Value = 14 : f.NumericUpDown_03.Value = 10
+        Assert.Equal(S(126) & vbCrLf & vbCrLf & S(128) & "11" & S(129) & "12" & S(130), Klick(f, f.Button15, f.TextBox64))
         Schliessen(f)
     End Sub
 
@@ -85,10 +88,25 @@ Public Class RechnerTests
         f.TextBox8.Value = 30 : f.TextBox9.Value = 40 : f.NumericUpDown5.Value = 2
         f.Button21.PerformClick()
         Assert.Equal(S(175) & "50" & S(176) & "0" & S(164) & "15:33:20" & S(177) & vbCrLf & vbCrLf & S(178) & "Feuerkatapult" & S(179) & "3" & S(180) & vbCrLf & vbCrLf & S(181) & "Equites Legati" & S(179) & "16" & S(180), f.TextBox10.Text)
+        ' The second tab finds the Feuerkatapult at the first tab's time at Turnierplatz level 2.
         f.TabControl2.SelectedIndex = 1
-        f.TextBox9.Value = 0 : f.TextBox12.Value = 6
+        f.TextBox12.Value = 15 : f.TextBox13.Value = 33 : f.TextBox14.Value = 20
+        f.Button21.PerformClick()
+        Assert.Contains(S(196) & "2:" & vbNewLine & "Feuerkatapult    3    15:33:20" & vbNewLine, f.TextBox10.Text)
+        f.TextBox9.Value = 0 : f.TextBox12.Value = 6 : f.TextBox13.Value = 0 : f.TextBox14.Value = 0
         f.Button21.PerformClick()
         Assert.Equal(S(197) & vbNewLine & vbNewLine & "Prätorianer    5    06:00:00" & vbNewLine & "Siedler    5    06:00:00" & vbNewLine, f.TextBox10.Text)
+        Schliessen(f)
+    End Sub
+
+    ''' <summary>"Berechnen" straight after the start: no unit checked yet; Holzfäller level 1 from nothing in stock.</summary>
+    <Fact>
+    Public Sub BerechnenNachDemStart()
+        Dim f = Starten(), S = f.Sprache
+        f.Button3.PerformClick() : f.Button21.PerformClick()
+        Assert.Equal(S(174), f.TextBox10.Text)
+        f.Button4.PerformClick() : f.Button25.PerformClick()
+        Assert.StartsWith(S(292) & "1:" & vbLf & "40" & S(204), f.Textbox16.Text.Replace(vbCr, ""))
         Schliessen(f)
     End Sub
 
