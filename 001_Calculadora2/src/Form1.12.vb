@@ -193,6 +193,9 @@ Partial Public Class Form1
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         If RadioButton10.Checked = False Then
             If MsgBox("Wenn Sie den Spieler nicht in der Allianz löschen, wird er nur aus der Calculadora-Liste gelöscht! Fortfahren?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            ' Only the Calculadora entry goes, in the order given below; the server is not asked.
+            allis.RemoveAt(ComboBox12.SelectedIndex) : ComboBox13.Items.RemoveAt(ComboBox12.SelectedIndex) : ComboBox12.Items.RemoveAt(ComboBox12.SelectedIndex)
+            Exit Sub
         Else
             If MsgBox("Wollen Sie ihren Account auf dem Server wirklich löschen? Alle gespeicherten Daten gehen dabei verloren!", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         End If

@@ -20,7 +20,9 @@ Public Class Server
     End Class
     Private Class Spieler
         Public Passwort As String
-        Public Truppen As String ' Trupp & Chr(2) & Standort & Chr(2) & Herkunft, Nothing until Modus=8
+        ' Trupp & Chr(2) & Herkunft & Chr(2) & Standort, the order TabControl3 reads. Until Modus=8 it
+        ' is the record Button32 sends with empty fields: three rows of ten 0, places without name.
+        Public Truppen As String = String.Join(Chr(6), Enumerable.Repeat(String.Join(Chr(5), Enumerable.Repeat("0", 10)), 3)) & Chr(2) & Chr(6) & Chr(5) & Chr(2) & Chr(6) & Chr(5)
     End Class
 
     Private ReadOnly serverPasswort As String
@@ -151,14 +153,12 @@ Public Class Server
             Case "8" ' store the player's troops
                 code = Anmelden(f, ally)
                 If code <> 1 Then Return Meldung(code)
-                ally.Mitglieder(Feld(f, "Name")).Truppen = Feld(f, "Trupp") & Chr(2) & Feld(f, "Standort") & Chr(2) & Feld(f, "Herkunft")
+                ally.Mitglieder(Feld(f, "Name")).Truppen = Feld(f, "Trupp") & Chr(2) & Feld(f, "Herkunft") & Chr(2) & Feld(f, "Standort")
                 Return "Truppen gespeichert!"
             Case "7" ' answer the stored troops
                 code = Anmelden(f, ally)
                 If code <> 1 Then Return Meldung(code)
-                Dim truppen As String = ally.Mitglieder(Feld(f, "Name")).Truppen
-                If truppen Is Nothing Then Return "Keine Truppen gespeichert!"
-                Return truppen
+                Return ally.Mitglieder(Feld(f, "Name")).Truppen
             Case Else
                 Return "Unbekannter Modus!"
         End Select

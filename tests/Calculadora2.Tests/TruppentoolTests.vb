@@ -115,6 +115,14 @@ Public Class TruppentoolTests
         Assert.Equal({"Bert" & Eintrag}, Liste(f.ComboBox13))
         Assert.Equal({"Bert" & Eintrag}, Liste(f.ComboBox12))
         Assert.Equal("Bert", Allis(f).Single()(4))
+        ' Nur die Verbindung: Bert bleibt auf dem Server und kann sich wieder einloggen.
+        f.RadioButton11.Checked = True : f.ComboBox12.SelectedIndex = 0
+        f.Button30.PerformClick()
+        Assert.Equal("Wenn Sie den Spieler nicht in der Allianz löschen, wird er nur aus der Calculadora-Liste gelöscht! Fortfahren?", Meldungen.Last)
+        Assert.Equal({0, 0, 0}, {Allis(f).Count, f.ComboBox13.Items.Count, f.ComboBox12.Items.Count})
+        Anmelden(f, f.Button28, "Bert")
+        Assert.Equal({"Erfolgreich eingeloggt!"}, Meldungen.Skip(Meldungen.Count - 1))
+        Assert.Equal({"Bert" & Eintrag}, Liste(f.ComboBox13))
         Schliessen(f)
     End Sub
 
@@ -122,7 +130,11 @@ Public Class TruppentoolTests
     Public Sub EigeneTruppen()
         Dim f = Starten()
         Anlegen(f, "Anna") : f.ComboBox13.SelectedIndex = 0
-        ' Button32 liegt auf "Eigene Truppen", die ohne Truppen nicht aufgeht.
+        ' Ein neues Mitglied bekommt eine Zeile mit Nullen.
+        f.TabControl3.SelectedIndex = 1
+        Dim zeile = Function(r As Integer) f.DataGridView2.Rows(r).Cells.Cast(Of DataGridViewCell).Take(12).Select(Function(c) CStr(c.Value))
+        Assert.Equal({" (|)", " (|)"}.Concat(Enumerable.Repeat("0", 10)), zeile(0))
+        f.TabControl3.SelectedIndex = 0
         Aufruf(f, "Button32_Click", f.Button32, EventArgs.Empty)
         Assert.False(f.TextBox61.ReadOnly) : Assert.Equal("Hinzufügen", f.Button32.Text)
         For i = 32 To 61 : f.Panel5.Controls("TextBox" & i).Text = CStr(i) : Next
@@ -132,8 +144,9 @@ Public Class TruppentoolTests
         Assert.Equal("Truppen gespeichert!", Meldungen.Last)
         Assert.True(f.TextBox61.ReadOnly) : Assert.Equal("Editieren", f.Button32.Text)
         f.TabControl3.SelectedIndex = 1 : f.TabControl3.SelectedIndex = 0 : f.TabControl3.SelectedIndex = 1
-        Assert.Equal(1, f.DataGridView2.Rows.Count)
-        Assert.Equal({"Dorf (12|-3)", "Heim (5|7)"}.Concat(Enumerable.Range(32, 10).Select(Function(i) CStr(i))), f.DataGridView2.Rows(0).Cells.Cast(Of DataGridViewCell).Take(12).Select(Function(c) CStr(c.Value)))
+        Assert.Equal(2, f.DataGridView2.Rows.Count)
+        Assert.Equal({"Herkunft", "Standort"}, {f.DataGridView2.Columns(0).HeaderText, f.DataGridView2.Columns(1).HeaderText})
+        Assert.Equal({"Heim (5|7)", "Dorf (12|-3)"}.Concat(Enumerable.Range(32, 10).Select(Function(i) CStr(i))), zeile(1))
         Schliessen(f)
     End Sub
 
