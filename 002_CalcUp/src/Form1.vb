@@ -7,6 +7,9 @@ Public Class Form1
         End If
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono loses part of the client height set in the designer (before the border style), so the
+        ' buttons would lie below the window's edge: the client area is made to hold them.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then ClientSize = New Drawing.Size(Button2.Right + Button1.Left, Button2.Bottom + Button1.Left)
         Application.DoEvents()
         Dim clargs() As String = System.Environment.GetCommandLineArgs()
         Dim Version_am_Server As String

@@ -58,6 +58,8 @@ Public Class CalcUpTests
         Assert.Equal("Ihre Version ist bereits aktuell", w("Label1"))
         Assert.Equal("2.0", w("Label5"))
         Assert.Equal("False", w("Update"))
+        ' Both buttons lie whole inside the window's client area.
+        Assert.Equal("True", w("Knoepfe"))
         Assert.False(w.ContainsKey("Meldung"))
     End Sub
 

@@ -29,6 +29,7 @@ Module Fahrer
             Console.WriteLine(c.Name & "=" & c.Text)
         Next
         Console.WriteLine("Update=" & Fenster.Button2.Enabled)
+        Console.WriteLine("Knoepfe=" & {Fenster.Button1, Fenster.Button2}.All(Function(k) Fenster.ClientRectangle.Contains(k.Bounds)))
     End Sub
 
     Private Sub Wecker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Wecker.Tick
