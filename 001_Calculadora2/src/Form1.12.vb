@@ -193,28 +193,25 @@ Partial Public Class Form1
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         If RadioButton10.Checked = False Then
             If MsgBox("Wenn Sie den Spieler nicht in der Allianz löschen, wird er nur aus der Calculadora-Liste gelöscht! Fortfahren?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-            ' Only the Calculadora entry goes, in the order given below; the server is not asked.
-            allis.RemoveAt(ComboBox12.SelectedIndex) : ComboBox13.Items.RemoveAt(ComboBox12.SelectedIndex) : ComboBox12.Items.RemoveAt(ComboBox12.SelectedIndex)
-            Exit Sub
         Else
             If MsgBox("Wollen Sie ihren Account auf dem Server wirklich löschen? Alle gespeicherten Daten gehen dabei verloren!", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         End If
         ' ComboBox12, ComboBox13 and allis share one index per account, so the selected index of
-        ' ComboBox12 picks the allis entry.
-        Dim abc As String = "Modus=5&AName=" & allis(ComboBox12.SelectedIndex)(1) & "&APW=" & allis(ComboBox12.SelectedIndex)(2) & "&Name=" & allis(ComboBox12.SelectedIndex)(4) & "&PW=" & allis(ComboBox12.SelectedIndex)(5) & "&Welt=" & allis(ComboBox12.SelectedIndex)(3) & "&losch="
-        If MsgBox("Sie sind dabei, die Allianz auf dem Server zu löschen, wenn dort keine anderen Mitglieder mehr registriert sind! Fortfahren?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        ' losch=1 is only added after this last confirmation.
-        abc &= "1"
-        Dim ags As String = verb(allis(ComboBox12.SelectedIndex)(0), abc)
-        If ags = "1" Then
+        ' ComboBox12 picks the allis entry. Only the deletion in the alliance asks the server.
+        If RadioButton10.Checked Then
+            Dim abc As String = "Modus=5&AName=" & allis(ComboBox12.SelectedIndex)(1) & "&APW=" & allis(ComboBox12.SelectedIndex)(2) & "&Name=" & allis(ComboBox12.SelectedIndex)(4) & "&PW=" & allis(ComboBox12.SelectedIndex)(5) & "&Welt=" & allis(ComboBox12.SelectedIndex)(3) & "&losch="
+            If MsgBox("Sie sind dabei, die Allianz auf dem Server zu löschen, wenn dort keine anderen Mitglieder mehr registriert sind! Fortfahren?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            ' losch=1 is only added after this last confirmation.
+            abc &= "1"
+            Dim ags As String = verb(allis(ComboBox12.SelectedIndex)(0), abc)
+            If ags <> "1" Then MsgBox(ags) : Exit Sub
             MsgBox("Spieler erfolgreich gelöscht!")
-            ' allis and ComboBox13 must go first, because their index is read from ComboBox12,
-            ' and removing the ComboBox12 item changes SelectedIndex.
-            allis.RemoveAt(ComboBox12.SelectedIndex)
-            ComboBox13.Items.RemoveAt(ComboBox12.SelectedIndex)
-            ComboBox12.Items.RemoveAt(ComboBox12.SelectedIndex)
-        Else : MsgBox(ags)
         End If
+        ' allis and ComboBox13 must go first, because their index is read from ComboBox12,
+        ' and removing the ComboBox12 item changes SelectedIndex.
+        allis.RemoveAt(ComboBox12.SelectedIndex)
+        ComboBox13.Items.RemoveAt(ComboBox12.SelectedIndex)
+        ComboBox12.Items.RemoveAt(ComboBox12.SelectedIndex)
 
 
     End Sub
