@@ -52,7 +52,7 @@ Public MustInherit Class HttpStandIn
         Dim client As TcpClient = o
         Try
             Using client
-                Dim ns As NetworkStream = client.GetStream()
+                Dim ns As Stream = client.GetStream()
                 Dim kopf As String = KopfLesen(ns)
                 If kopf IsNot Nothing Then Bearbeiten(ns, kopf)
             End Using
@@ -62,10 +62,10 @@ Public MustInherit Class HttpStandIn
     End Sub
 
     ' Answers one request; kopf is the header up to the empty line.
-    Protected MustOverride Sub Bearbeiten(ByVal ns As NetworkStream, ByVal kopf As String)
+    Protected MustOverride Sub Bearbeiten(ByVal ns As Stream, ByVal kopf As String)
 
     ' Reads up to the empty line that ends the header; Nothing when the connection ends first.
-    Private Shared Function KopfLesen(ByVal ns As NetworkStream) As String
+    Protected Shared Function KopfLesen(ByVal ns As Stream) As String
         Dim ms As New MemoryStream
         Do
             Dim b As Integer = ns.ReadByte()

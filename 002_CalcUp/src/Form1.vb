@@ -2,8 +2,8 @@ Imports System.IO
 Imports Microsoft.VisualBasic.FileIO
 Public Class Form1
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If IO.File.Exists("travakt1.cau") Then
-            Kill("travakt1.cau")
+        If IO.File.Exists("calc2.cau") Then
+            Kill("calc2.cau")
         End If
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -19,7 +19,7 @@ Public Class Form1
             Version_am_Server = clargs(1)
         End If
         Dim Version_am_PC As String
-        Version_am_PC = FileVersionInfo.GetVersionInfo("Calculadora.2.exe").ProductVersion
+        Version_am_PC = If(IO.File.Exists("Calculadora.2.exe"), FileVersionInfo.GetVersionInfo("Calculadora.2.exe").ProductVersion, "0.0.0.0")
 
         Label4.Text = Version_am_PC
         Label5.Text = Version_am_Server
@@ -36,7 +36,7 @@ Public Class Form1
             If My.Computer.FileSystem.FileExists("calc2.cau") Then
                 My.Computer.FileSystem.DeleteFile("calc2.cau")
             End If
-            My.Computer.Network.DownloadFile("http://calc-updates.example/Programms/Calc2/calculadora2version.txt", "calc2.cau")
+            My.Computer.Network.DownloadFile("https://calc-updates.example/Programms/Calc2/calculadora2version.txt", "calc2.cau")
             Updatecheck = My.Computer.FileSystem.ReadAllText("calc2.cau")
         Catch ex As Exception
             MsgBox("Es trat ein Fehler auf! Schicken Sie bitte die Informationen aus der Err_Log.txt-Datei im Verzeichnis dieses Programmes an support@calc-updates.example, um Support zu erhalten.")
@@ -48,15 +48,15 @@ Public Class Form1
         ' Mono's progress window for DownloadFile fails in its constructor, so it shows on Windows only.
         Dim fenster As Boolean = Environment.OSVersion.Platform <> PlatformID.Unix
         Try
-            If My.Computer.FileSystem.FileExists("Trav-Kart.exe") = True Then
-                My.Computer.FileSystem.DeleteFile("Trav-Kart.exe")
+            If My.Computer.FileSystem.FileExists("Calculadora.2.exe") = True Then
+                My.Computer.FileSystem.DeleteFile("Calculadora.2.exe")
             End If
-            My.Computer.Network.DownloadFile("http://calc-updates.example/Programms/Calc2/Calculadora.2.exe", "Calculadora.2.exe", "", "", fenster, 500, True, UICancelOption.ThrowException)
+            My.Computer.Network.DownloadFile("https://calc-updates.example/Programms/Calc2/Calculadora.2.exe", "Calculadora.2.exe", "", "", fenster, 500, True, UICancelOption.ThrowException)
             Label7.Text = "Erfolgreich!"
             If My.Computer.FileSystem.FileExists("Calc2Hilfe.pdf") = True Then
                 My.Computer.FileSystem.DeleteFile("Calc2Hilfe.pdf")
             End If
-            My.Computer.Network.DownloadFile("http://calc-updates.example/Programms/Calc2/Calc2Hilfe.pdf", "Calc2Hilfe.pdf", "", "", fenster, 500, True, UICancelOption.ThrowException)
+            My.Computer.Network.DownloadFile("https://calc-updates.example/Programms/Calc2/Calc2Hilfe.pdf", "Calc2Hilfe.pdf", "", "", fenster, 500, True, UICancelOption.ThrowException)
             Label9.Text = "Erfolgreich!"
             Label7.Text = Label9.Text
             Button1.Text = "Schließen"

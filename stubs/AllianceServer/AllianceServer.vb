@@ -34,7 +34,7 @@ Public Class Server
         serverPasswort = password
     End Sub
 
-    Protected Overrides Sub Bearbeiten(ByVal ns As NetworkStream, ByVal kopf As String)
+    Protected Overrides Sub Bearbeiten(ByVal ns As Stream, ByVal kopf As String)
         Dim zeilen() As String = kopf.Split({vbCrLf}, StringSplitOptions.None)
         ' Request line: Methode Ziel Version; the target is either /pfad or http://host/pfad.
         Dim teile() As String = zeilen(0).Split(" "c)
@@ -71,7 +71,7 @@ Public Class Server
     End Sub
 
     ' The body ends when the connection closes (Connection: close).
-    Private Shared Sub Senden(ByVal ns As NetworkStream, ByVal status As String, ByVal text As String)
+    Private Shared Sub Senden(ByVal ns As Stream, ByVal status As String, ByVal text As String)
         Dim rumpf() As Byte = Encoding.UTF8.GetBytes(text)
         Dim kopf() As Byte = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Type: text/plain; charset=utf-8" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
         ns.Write(kopf, 0, kopf.Length)

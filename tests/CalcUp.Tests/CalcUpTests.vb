@@ -17,15 +17,35 @@ Public Class CalcUpTests
         File.WriteAllText(Path.Combine(dateien, "calculadora2version.txt"), "2.1")
     End Sub
 
-    ''' <summary>Starts CalcUp through Fahrer with the update server stand-in as proxy; returns what it printed.</summary>
+    ''' <summary>A folder with a certificate for calc-updates.example (c.pfx, made with openssl) that Mono trusts when it is HOME.</summary>
+    Private Shared ReadOnly heim As String = Zertifikat()
+
+    Private Shared Function Zertifikat() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "calcuptest", "tls-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(d)
+        For Each befehl In {"openssl req -x509 -newkey rsa:2048 -nodes -days 2 -subj /CN=calc-updates.example -addext subjectAltName=DNS:calc-updates.example -keyout k.pem -out c.pem",
+                            "openssl pkcs12 -export -inkey k.pem -in c.pem -out c.pfx -passout pass: -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1",
+                            "cert-sync --user c.pem"}
+            Dim info As New ProcessStartInfo(befehl.Split(" "c)(0), befehl.Substring(befehl.IndexOf(" "c) + 1)) With {.WorkingDirectory = d, .UseShellExecute = False}
+            info.EnvironmentVariables("HOME") = d
+            Using p As Process = Process.Start(info)
+                p.WaitForExit()
+                If p.ExitCode <> 0 Then Throw New Exception(befehl & " failed")
+            End Using
+        Next
+        Return d
+    End Function
+
+    ''' <summary>Starts CalcUp through Fahrer with the update server stand-in (https only) as proxy; returns what it printed.</summary>
     Private Function Starten(ByVal argument As String, ByVal schritte As String, Optional ByVal erreichbar As Boolean = True) As Dictionary(Of String, String)
-        Dim server As New UpdateServer.Server(dateien, 0)
+        Dim server As New UpdateServer.Server(dateien, 0, New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(heim, "c.pfx")))
         server.Start()
         Try
             Dim port As Integer = server.Port
             If Not erreichbar Then server.Stop()
             Dim info As New ProcessStartInfo("mono", """" & Path.Combine(programm, "CalcUp.Tests.exe") & """ " & argument) With {.WorkingDirectory = ordner, .UseShellExecute = False, .RedirectStandardOutput = True}
             info.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & port
+            info.EnvironmentVariables("HOME") = heim
             info.EnvironmentVariables("CALCUP_SCHRITTE") = schritte
             Dim werte As New Dictionary(Of String, String)
             Dim p As New Process With {.StartInfo = info}
@@ -76,10 +96,10 @@ Public Class CalcUpTests
 
     <Fact>
     Public Sub SchliessenStartetCalculadoraUndLoeschtCau()
-        File.WriteAllText(Path.Combine(ordner, "travakt1.cau"), "")
+        File.WriteAllText(Path.Combine(ordner, "calc2.cau"), "")
         Dim w = Starten("2.0", "Schliessen")
         Assert.Equal("False", w("Offen"))
-        Assert.False(File.Exists(Path.Combine(ordner, "travakt1.cau")))
+        Assert.False(File.Exists(Path.Combine(ordner, "calc2.cau")))
         ' Calculadora.2 creates its Daten.mdb beside itself when it starts.
         Dim mdb As String = Path.Combine(ordner, "Daten.mdb")
         Dim bis As Date = Now.AddSeconds(60)
