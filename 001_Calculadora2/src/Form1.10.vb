@@ -31,10 +31,10 @@ Partial Public Class Form1
 
             End If
         Else
-            Dim neu As Short = wo
+            Dim neu As Integer = wo
             ' Splitting on vbStx counts the occurrences of was, and that count bounds the loop.
-            For i As Short = 0 To CShort(worin.Text.Replace(was, vbStx).Split(vbStx).Count - 1)
-                neu = CShort(worin.Find(was, neu, RichTextBoxFinds.MatchCase) + was.Length)
+            For i As Integer = 0 To worin.Text.Replace(was, vbStx).Split(vbStx).Count - 1
+                neu = worin.Find(was, neu, RichTextBoxFinds.MatchCase) + was.Length
                 ' Find returned -1, so no further match exists. Each successful Find selects the
                 ' match, which is why the style set below applies only to it.
                 If neu = -1 + was.Length Then
@@ -103,13 +103,14 @@ Partial Public Class Form1
         End If
 
         ' This subtracts the cost of level 1, 2, 3 and so on from the stock until any of the four
-        ' resources reaches zero or below, then returns that level.
+        ' resources reaches zero or below, then returns that level. Level 1 costs the base, as in
+        ' resser.
         While True
             For i As Short = 0 To 3
                 ' Each level's cost is rounded to the nearest multiple of 5 before it is
                 ' subtracted. For example, 1238 becomes 1235 + Round(3/5)*5 = 1240, and 1237
                 ' becomes 1235.
-                resstand(i) -= ((kos(i) * growth ^ ust) \ 5) * 5 + Math.Round((kos(i) * growth ^ ust Mod 5) / 5) * 5
+                resstand(i) -= ((kos(i) * growth ^ (ust - 1)) \ 5) * 5 + Math.Round((kos(i) * growth ^ (ust - 1) Mod 5) / 5) * 5
             Next
             If resstand(0) <= 0 Or resstand(1) <= 0 Or resstand(2) <= 0 Or resstand(3) <= 0 Then Exit While
             ust += 1

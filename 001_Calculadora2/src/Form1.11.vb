@@ -217,7 +217,7 @@ Partial Public Class Form1
                 ' T3.5 and T4 both select RadioButton9. Only T3 oder Älter selects RadioButton8.
                 If Volkstyp <> "T3 oder Älter" Then RadioButton9.Checked = True Else RadioButton8.Checked = True
             End If
-        Catch ex As Exception : MsgBox(Sprache(312)) : End Try
+        Catch ex As Exception : datenbank.Close() : MsgBox(Sprache(312)) : End Try
     End Sub
     ''' <summary>
     ''' The kosten array is changed in place and then returned, so every caller passes a freshly
@@ -275,8 +275,8 @@ Partial Public Class Form1
             ' The level is set after the stock, production and cost fields. Its ValueChanged calls
             ' resser(True), but only if the value actually changes.
             NumericUpDown17.Value = DataGridView3.Rows(e.RowIndex).Cells(3).Value + 1
-            ' Here only T3.5 selects RadioButton9, so T4 selects RadioButton8.
-            If Label125.Text = "T3.5" Then RadioButton9.Checked = True Else RadioButton8.Checked = True
+            ' As in the transfer above, T3.5 and T4 select RadioButton9 and only T3 oder Älter RadioButton8.
+            If Label125.Text <> "T3 oder Älter" Then RadioButton9.Checked = True Else RadioButton8.Checked = True
             Button25_Click(Button25, System.EventArgs.Empty)
         End If
     End Sub

@@ -52,8 +52,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
-        Dim uri As New System.Uri(ComboBox18.Text)
-        If uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
+        Dim uri As System.Uri = Nothing
+        If Not System.Uri.TryCreate(ComboBox18.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
             MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
             Exit Sub
         End If
@@ -69,10 +69,14 @@ Partial Public Class Form1
         If TextBox26.Text = "" Then MsgBox("Geben Sie eine Spielwelt an!") : Exit Sub
         ' The world must have 3 or 4 dot-separated parts, and the second part must be "travian".
         If TextBox26.Text.Split(".").Count < 3 OrElse TextBox26.Text.Split(".").Count > 4 OrElse TextBox26.Text.Split(".")(1) <> "travian" Then MsgBox("Geben Sie die Spielwelt im Format welt1.travian.de an!") : Exit Sub
-        Dim abc As String = "aut=" & TextBox18.Text & "&Modus=3&AName=" & TextBox19.Text & "&APW=" & TextBox20.Text & "&Name=" & TextBox21.Text & "&PW=" & TextBox22.Text & "&Welt=" & TextBox26.Text & "&Art=" & ComboBox15.SelectedIndex & "&Lead=9"
-        Dim prud As Int16 = verb(ComboBox18.Text, abc)
-        If prud = -2 Then MsgBox("Spieler schon vorhanden!") : Exit Sub
-        If prud = -1 Then MsgBox("Allianzname in Welt bereits vorhanden!") : Exit Sub
+        Dim abc As String = "aut=" & WebUtility.UrlEncode(TextBox18.Text) & "&Modus=3&AName=" & WebUtility.UrlEncode(TextBox19.Text) & "&APW=" & WebUtility.UrlEncode(TextBox20.Text) & "&Name=" & WebUtility.UrlEncode(TextBox21.Text) & "&PW=" & WebUtility.UrlEncode(TextBox22.Text) & "&Welt=" & WebUtility.UrlEncode(TextBox26.Text) & "&Art=" & ComboBox15.SelectedIndex & "&Lead=9"
+        Dim prud As String = verb(ComboBox18.Text, abc)
+        If prud = "-2" Then MsgBox("Spieler schon vorhanden!") : Exit Sub
+        If prud = "-1" Then MsgBox("Allianzname in Welt bereits vorhanden!") : Exit Sub
+        If prud = "-3" Then MsgBox("Server ist nicht eingerichtet!") : Exit Sub
+        If prud = "-4" Then MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!") : Exit Sub
+        ' Any other text from the server is its message that nothing was created.
+        If Not IsNumeric(prud) Then MsgBox(prud) : Exit Sub
         MsgBox("Allianz erfolgreich angelegt!")
         allis.Add({ComboBox18.Text, TextBox19.Text, TextBox20.Text, TextBox26.Text, TextBox21.Text, TextBox22.Text, False})
         ComboBox13.Items.Add(TextBox21.Text & " - " & TextBox19.Text & " - " & TextBox26.Text)
@@ -103,19 +107,20 @@ Partial Public Class Form1
         End Try
     End Function
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
-        Dim uri As New System.Uri(ComboBox17.Text)
-        If uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
+        Dim uri As System.Uri = Nothing
+        If Not System.Uri.TryCreate(ComboBox17.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
             MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
             Exit Sub
         End If
         ' The reply to Modus=1 is a list of alliances, each ending in Chr(2). The trailing one is
-        ' trimmed so no empty item is added. The error codes are checked on the first item.
+        ' trimmed so no empty item is added. The error codes and an empty reply (one empty item)
+        ' are checked on the first item.
         Dim ant() As String = verb(ComboBox17.Text, "Modus=1").TrimEnd(Chr(2)).Split(Chr(2))
         If ant(0) = "-3" Then
             MsgBox("Server ist nicht eingerichtet!")
         ElseIf ant(0) = "-4" Then
             MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
-        ElseIf ant.Count = 0 Then
+        ElseIf ant(0) = "" Then
             MsgBox("Keine Allianzen auf diesem Server!")
         Else
             ComboBox11.Items.Clear()
@@ -126,8 +131,8 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
-        Dim uri As New System.Uri(ComboBox17.Text)
-        If uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
+        Dim uri As System.Uri = Nothing
+        If Not System.Uri.TryCreate(ComboBox17.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
             MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
             Exit Sub
         End If
@@ -145,12 +150,16 @@ Partial Public Class Form1
         If allis.Exists(Function(x) x.SequenceEqual({ComboBox17.Text, alleng(0), TextBox25.Text, alleng(1), TextBox23.Text, TextBox24.Text, CStr(CheckBox4.Checked)})) Then
             MsgBox("Eintrag bereits vorhanden!")
         Else
-            Dim post As String = "Modus=4&AName=" & alleng(0) & "&Welt=" & alleng(1) & "&APW=" & TextBox25.Text & "&Name=" & TextBox23.Text & "&PW=" & TextBox24.Text & "&Art=" & ComboBox16.SelectedIndex & "&Rang=0"
+            Dim post As String = "Modus=4&AName=" & WebUtility.UrlEncode(alleng(0)) & "&Welt=" & WebUtility.UrlEncode(alleng(1)) & "&APW=" & WebUtility.UrlEncode(TextBox25.Text) & "&Name=" & WebUtility.UrlEncode(TextBox23.Text) & "&PW=" & WebUtility.UrlEncode(TextBox24.Text) & "&Art=" & ComboBox16.SelectedIndex & "&Rang=0"
             Dim temp As String = verb(ComboBox17.Text, post)
             If temp = "-2" Then
                 MsgBox("Allianz-Passwort falsch!")
             ElseIf temp = "-1" Then
                 MsgBox("Spieler mit dem selben Namen bereits in Ally vorhanden! Bitte einloggen!")
+            ElseIf temp = "-3" Then
+                MsgBox("Server ist nicht eingerichtet!")
+            ElseIf temp = "-4" Then
+                MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
             Else
                 MsgBox("Erfolgreich registriert!")
                 allis.Add({ComboBox17.Text, alleng(0), TextBox25.Text, alleng(1), TextBox23.Text, TextBox24.Text, CheckBox4.Checked})
@@ -160,8 +169,8 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        Dim uri As New System.Uri(ComboBox17.Text)
-        If uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
+        Dim uri As System.Uri = Nothing
+        If Not System.Uri.TryCreate(ComboBox17.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
             MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
             Exit Sub
         End If
@@ -175,12 +184,16 @@ Partial Public Class Form1
         If allis.Exists(Function(x) x.SequenceEqual({ComboBox17.Text, alleng(0), TextBox25.Text, alleng(1), TextBox23.Text, TextBox24.Text, CStr(CheckBox4.Checked)})) Then
             MsgBox("Eintrag bereits vorhanden!")
         Else
-            Dim post As String = "Modus=6&AName=" & alleng(0) & "&Welt=" & alleng(1) & "&APW=" & TextBox25.Text & "&Name=" & TextBox23.Text & "&PW=" & TextBox24.Text & "&Art=" & ComboBox16.SelectedIndex & "&Rang=0"
+            Dim post As String = "Modus=6&AName=" & WebUtility.UrlEncode(alleng(0)) & "&Welt=" & WebUtility.UrlEncode(alleng(1)) & "&APW=" & WebUtility.UrlEncode(TextBox25.Text) & "&Name=" & WebUtility.UrlEncode(TextBox23.Text) & "&PW=" & WebUtility.UrlEncode(TextBox24.Text) & "&Art=" & ComboBox16.SelectedIndex & "&Rang=0"
             Dim temp As String = verb(ComboBox17.Text, post)
             If temp = "-2" Then
                 MsgBox("Allianz-Passwort falsch!")
             ElseIf temp = "-1" Then
                 MsgBox("Spieler-Name oder -Passwort falsch!")
+            ElseIf temp = "-3" Then
+                MsgBox("Server ist nicht eingerichtet!")
+            ElseIf temp = "-4" Then
+                MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
             Else
                 MsgBox("Erfolgreich eingeloggt!")
                 allis.Add({ComboBox17.Text, alleng(0), TextBox25.Text, alleng(1), TextBox23.Text, TextBox24.Text, CheckBox4.Checked})
@@ -199,7 +212,7 @@ Partial Public Class Form1
         ' ComboBox12, ComboBox13 and allis share one index per account, so the selected index of
         ' ComboBox12 picks the allis entry. Only the deletion in the alliance asks the server.
         If RadioButton10.Checked Then
-            Dim abc As String = "Modus=5&AName=" & allis(ComboBox12.SelectedIndex)(1) & "&APW=" & allis(ComboBox12.SelectedIndex)(2) & "&Name=" & allis(ComboBox12.SelectedIndex)(4) & "&PW=" & allis(ComboBox12.SelectedIndex)(5) & "&Welt=" & allis(ComboBox12.SelectedIndex)(3) & "&losch="
+            Dim abc As String = "Modus=5&AName=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(1)) & "&APW=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(2)) & "&Name=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(4)) & "&PW=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(5)) & "&Welt=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(3)) & "&losch="
             If MsgBox("Sie sind dabei, die Allianz auf dem Server zu löschen, wenn dort keine anderen Mitglieder mehr registriert sind! Fortfahren?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
             ' losch=1 is only added after this last confirmation.
             abc &= "1"
@@ -250,6 +263,8 @@ Partial Public Class Form1
             ' place". The places form the key and the names go into the value.
             Dim ags As String = verb(allis(ComboBox13.SelectedIndex)(0), "Modus=7&" & anmeldung())
             Dim ww() As String = ags.Split(Chr(2))
+            ' An error code or a message from the server has no three parts: it is shown.
+            If ww.Count < 3 Then MsgBox(ags) : Exit Sub
             ' Example: parts "Ana" Chr(6) "p1" and "Bo" Chr(6) "p2" give the key "p1_p2" and a
             ' value of troops Chr(7) "Ana_Bo".
             Dim chh As String = ww(1).Split(Chr(6))(1) & "_" & ww(2).Split(Chr(6))(1)
@@ -277,7 +292,7 @@ Partial Public Class Form1
             ' Each row is joined with Chr(5) and the trailing separator is trimmed. Rows are
             ' joined with Chr(6). Standort and Herkunft each send a text Chr(6) one value Chr(5)
             ' another, the same layout that aktual splits.
-            Dim abc As String = verb(allis(ComboBox13.SelectedIndex)(0), "Modus=8&" & anmeldung() & "&Trupp=" & ff(0).Trim(Chr(5)) & Chr(6) & ff(1).Trim(Chr(5)) & Chr(6) & ff(2).Trim(Chr(5)) & "&Standort=" & TextBox17.Text & Chr(6) & TextBox27.Text & Chr(5) & TextBox28.Text & "&Herkunft=" & TextBox29.Text & Chr(6) & TextBox30.Text & Chr(5) & TextBox31.Text)
+            Dim abc As String = verb(allis(ComboBox13.SelectedIndex)(0), "Modus=8&" & anmeldung() & "&Trupp=" & WebUtility.UrlEncode(ff(0).Trim(Chr(5)) & Chr(6) & ff(1).Trim(Chr(5)) & Chr(6) & ff(2).Trim(Chr(5))) & "&Standort=" & WebUtility.UrlEncode(TextBox17.Text & Chr(6) & TextBox27.Text & Chr(5) & TextBox28.Text) & "&Herkunft=" & WebUtility.UrlEncode(TextBox29.Text & Chr(6) & TextBox30.Text & Chr(5) & TextBox31.Text))
             MsgBox(abc)
             panelag(False)
 
@@ -287,7 +302,7 @@ Partial Public Class Form1
     ' Die Anmeldedaten des in ComboBox13 gewählten Eintrags, in der Reihenfolge von Button30.
     Private Function anmeldung() As String
         Dim i As Int16 = ComboBox13.SelectedIndex
-        Return "AName=" & allis(i)(1) & "&APW=" & allis(i)(2) & "&Name=" & allis(i)(4) & "&PW=" & allis(i)(5) & "&Welt=" & allis(i)(3)
+        Return "AName=" & WebUtility.UrlEncode(allis(i)(1)) & "&APW=" & WebUtility.UrlEncode(allis(i)(2)) & "&Name=" & WebUtility.UrlEncode(allis(i)(4)) & "&PW=" & WebUtility.UrlEncode(allis(i)(5)) & "&Welt=" & WebUtility.UrlEncode(allis(i)(3))
     End Function
 
     ' Öffnet (True) oder sperrt (False) die Truppenfelder in Panel5; die Beschriftung von

@@ -47,9 +47,8 @@ Partial Public Class Form1
                 Me.datenbank.Open()
                 reader = befragen.ExecuteReader()
                 While reader.Read()
-                    ' The VB upper bound makes FieldCount+1 slots, so each row list ends with one
-                    ' extra Nothing entry.
-                    ReDim values(reader.FieldCount)
+                    ' The VB upper bound is FieldCount - 1, so each row list holds exactly the fields.
+                    ReDim values(reader.FieldCount - 1)
                     reader.GetValues(values)
                     listereturn.Add(values.ToList)
                 End While

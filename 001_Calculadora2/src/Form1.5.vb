@@ -139,7 +139,7 @@ Partial Public Class Form1
             xn.AppendChild(root)
         Else
             root = xn.Item("CurKoords")
-            root.Attributes("Koord").Value = TextBox6.Text & ChrW(2) & TextBox7.Text & ChrW(2) & TextBox8.Text & ChrW(2) & TextBox9.Text & ChrW(2)
+            root.Attributes("Koord").Value = TextBox6.Text & ChrW(2) & TextBox7.Text & ChrW(2) & TextBox8.Text & ChrW(2) & TextBox9.Text
         End If
 
         xn = doc.SelectSingleNode("/Calculadora/Ressie[1]")

@@ -97,9 +97,10 @@ Partial Public Class Form1
         Dim knoten As XmlNode = doc.SelectSingleNode("/Calculadora/KaSim[1]")
         For int16 As Short = 0 To knoten.ChildNodes.Count - 1
             Dim knoto As XmlNode = knoten.ChildNodes(int16)
-            Dim ka As kampfsatz
+            Dim ka As New kampfsatz
             ka.angreifer = knoto.Attributes("angreifer").Value
-            ' An empty angeg leaves ka.angeg unassigned instead of failing in CBool.
+            ' An empty angeg leaves ka.angeg unassigned instead of failing in CBool; ka starts empty
+            ' for each record.
             If knoto.Attributes("angeg").Value <> "" Then
                 ka.angeg = {CBool(knoto.Attributes("angeg").Value)}
             End If
@@ -123,8 +124,11 @@ Partial Public Class Form1
         Next
         'Global-Dating
         knoten = doc.SelectSingleNode("/Calculadora/Global[1]")
-        glospra = knoten("Start").Attributes("Sprache").Value
-        ToolStripComboBox1.SelectedIndex = knoten("Start").Attributes("Beginn").Value
+        ' A Global section without Start (written by xmlers, or added above) keeps the defaults.
+        If knoten("Start") IsNot Nothing Then
+            glospra = knoten("Start").Attributes("Sprache").Value
+            ToolStripComboBox1.SelectedIndex = knoten("Start").Attributes("Beginn").Value
+        End If
 
         'Kulturpunkte
         knoten = doc.SelectSingleNode("/Calculadora/Kultur[1]")
@@ -139,7 +143,7 @@ Partial Public Class Form1
 
         'Wegezeitrechnung
         knoten = doc.SelectSingleNode("/Calculadora/WegZeit[1]")
-        If knoten IsNot Nothing Then
+        If knoten("CurKoords") IsNot Nothing Then
             ' Koord must hold four Chr(2)-separated parts, one for each coordinate box.
             Dim ca = knoten("CurKoords").Attributes("Koord").Value.Split(Chr(2))
             TextBox6.Text = ca(0)

@@ -78,8 +78,8 @@ Public Class Server
         ns.Write(rumpf, 0, rumpf.Length)
     End Sub
 
-    ' The client joins raw values with & and = without encoding them, so the body is split on
-    ' those and each part is decoded leniently (+ as space, %xx where valid); Chr(5)/Chr(6) stay.
+    ' The body is URL-encoded form data: it is split on & and = and each part is decoded (+ as
+    ' space, %xx).
     ' A repeated field keeps its last value, a missing one reads as "".
     Private Shared Function Formular(ByVal rumpf As String) As Dictionary(Of String, String)
         Dim f As New Dictionary(Of String, String)

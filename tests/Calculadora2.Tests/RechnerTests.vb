@@ -132,7 +132,7 @@ Public Class RechnerTests
         f.ComboBox9.SelectedIndex = 9 : f.NumericUpDown17.Value = 10
         Assert.Equal({1200D, 1475D, 830D, 370D}, kosten())
         f.Button25.PerformClick()
-        Assert.StartsWith(S(292) & "10:" & vbLf & "200" & S(204) & "475" & S(205) & "-170" & S(206) & "-630" & S(207) & vbLf & vbLf & S(256) & "0" & S(164) & "4:45:0" & S(165) & vbLf & vbLf & S(258) & "4" & S(259) & vbLf & vbLf & vbLf & S(265) & vbLf & S(266), f.Textbox16.Text.Replace(vbCr, ""))
+        Assert.StartsWith(S(292) & "10:" & vbLf & "200" & S(204) & "475" & S(205) & "-170" & S(206) & "-630" & S(207) & vbLf & vbLf & S(256) & "0" & S(164) & "4:45:0" & S(165) & vbLf & vbLf & S(258) & "5" & S(259) & vbLf & vbLf & vbLf & S(265) & vbLf & S(266), f.Textbox16.Text.Replace(vbCr, ""))
         Schliessen(f)
     End Sub
 

@@ -16,5 +16,11 @@ Public Class StartTests
         f = Starten(ordner)
         Assert.Equal({False, False, False, True, False}, {f.Kampfsimulator.Visible, f.Kulturpunkterechner.Visible, f.WegZeitRechner.Visible, f.Resplan.Visible, f.Truppentool.Visible})
         Schliessen(f)
+        ' Speicher.xml as xmlers writes it: sections without Start and CurKoords.
+        ordner = Path.Combine(ordner, "leer") : Directory.CreateDirectory(ordner)
+        File.WriteAllText(Path.Combine(ordner, "Speicher.xml"), "<Calculadora><KaSim /><Kultur /><WegZeit /><Truppen /><Global /></Calculadora>")
+        f = Starten(ordner)
+        Assert.True(f.Kampfsimulator.Visible)
+        Schliessen(f)
     End Sub
 End Class

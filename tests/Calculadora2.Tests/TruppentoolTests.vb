@@ -80,7 +80,11 @@ Public Class TruppentoolTests
         Anlegen(f, "Anna")
         Anlegen(f, "Bert")
         Anlegen(f, "Anna", ally:="Zwei")
-        Assert.Equal({"Geben Sie einen Allianz-Namen an!", "Bitte geben Sie den Server im HTTP-Format an!", "Geben Sie die Spielwelt im Format welt1.travian.de an!", "Allianz erfolgreich angelegt!", "Allianzname in Welt bereits vorhanden!", "Spieler schon vorhanden!"}, Meldungen)
+        f.ComboBox18.Text = "127.0.0.1:" & srv.Port : f.Button26.PerformClick()
+        Anlegen(f, "Cara", aut:="falsch")
+        f.ComboBox18.Text = "http://127.0.0.1:" & FreierPort() : f.Button26.PerformClick()
+        Assert.Equal({"Geben Sie einen Allianz-Namen an!", "Bitte geben Sie den Server im HTTP-Format an!", "Geben Sie die Spielwelt im Format welt1.travian.de an!", "Allianz erfolgreich angelegt!", "Allianzname in Welt bereits vorhanden!", "Spieler schon vorhanden!",
+                      "Bitte geben Sie den Server im HTTP-Format an!", "Falsches Server-Passwort!", "Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!"}, Meldungen)
         Assert.Equal({"Anna" & Eintrag}, Liste(f.ComboBox13))
         Schliessen(f)
     End Sub
@@ -88,6 +92,9 @@ Public Class TruppentoolTests
     <Fact>
     Public Sub AllianzenHolenRegistrierenEinloggen()
         Dim f = Starten()
+        Anmelden(f, Nothing, "")
+        Assert.Equal({"Keine Allianzen auf diesem Server!"}, Meldungen)
+        Assert.False(f.Button29.Enabled)
         Anlegen(f, "Anna")
         Schliessen(f)
         f = Starten()
@@ -98,8 +105,9 @@ Public Class TruppentoolTests
         Anmelden(f, f.Button29, "Anna", pw:="x")
         Anmelden(f, f.Button28, "Anna", pw:="x")
         Anmelden(f, f.Button28, "Anna", apw:="x")
-        f.ComboBox17.Text = "http://127.0.0.1:" & FreierPort() : f.Button27.PerformClick()
-        Assert.Equal({"Erfolgreich registriert!", "Erfolgreich eingeloggt!", "Allianz-Passwort falsch!", "Spieler mit dem selben Namen bereits in Ally vorhanden! Bitte einloggen!", "Spieler-Name oder -Passwort falsch!", "Allianz-Passwort falsch!", "Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!"}, Meldungen)
+        f.ComboBox17.Text = "http://127.0.0.1:" & FreierPort() : f.Button27.PerformClick() : f.Button29.PerformClick() : f.Button28.PerformClick()
+        f.ComboBox17.Text = "127.0.0.1:" & srv.Port : f.Button27.PerformClick()
+        Assert.Equal({"Erfolgreich registriert!", "Erfolgreich eingeloggt!", "Allianz-Passwort falsch!", "Spieler mit dem selben Namen bereits in Ally vorhanden! Bitte einloggen!", "Spieler-Name oder -Passwort falsch!", "Allianz-Passwort falsch!"}.Concat(Enumerable.Repeat("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!", 3)).Concat({"Bitte geben Sie den Server im HTTP-Format an!"}), Meldungen)
         Assert.Equal({"Bert" & Eintrag, "Anna" & Eintrag}, Liste(f.ComboBox13))
         Schliessen(f)
     End Sub
@@ -139,14 +147,18 @@ Public Class TruppentoolTests
         Assert.False(f.TextBox61.ReadOnly) : Assert.Equal("Hinzufügen", f.Button32.Text)
         For i = 32 To 61 : f.Panel5.Controls("TextBox" & i).Text = CStr(i) : Next
         f.TextBox17.Text = "Dorf" : f.TextBox27.Text = "12" : f.TextBox28.Text = "-3"
-        f.TextBox29.Text = "Heim" : f.TextBox30.Text = "5" : f.TextBox31.Text = "7"
+        f.TextBox29.Text = "Haus & Hof" : f.TextBox30.Text = "5" : f.TextBox31.Text = "7"
         Aufruf(f, "Button32_Click", f.Button32, EventArgs.Empty)
         Assert.Equal("Truppen gespeichert!", Meldungen.Last)
         Assert.True(f.TextBox61.ReadOnly) : Assert.Equal("Editieren", f.Button32.Text)
         f.TabControl3.SelectedIndex = 1 : f.TabControl3.SelectedIndex = 0 : f.TabControl3.SelectedIndex = 1
         Assert.Equal(2, f.DataGridView2.Rows.Count)
         Assert.Equal({"Herkunft", "Standort"}, {f.DataGridView2.Columns(0).HeaderText, f.DataGridView2.Columns(1).HeaderText})
-        Assert.Equal({"Heim (5|7)", "Dorf (12|-3)"}.Concat(Enumerable.Range(32, 10).Select(Function(i) CStr(i))), zeile(1))
+        Assert.Equal({"Haus & Hof (5|7)", "Dorf (12|-3)"}.Concat(Enumerable.Range(32, 10).Select(Function(i) CStr(i))), zeile(1))
+        ' Server nicht erreichbar: die Antwort wird gezeigt.
+        srv.Stop()
+        f.TabControl3.SelectedIndex = 0 : f.TabControl3.SelectedIndex = 1
+        Assert.Equal("-4", Meldungen.Last)
         Schliessen(f)
     End Sub
 
