@@ -226,39 +226,40 @@ Partial Public Class Form1
     End Sub
     Private Sub XMLWriter()
         Dim ua As New UnicodeEncoding
-        Dim toschreiber As New XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.Desktop & "\test.xml", ua)
-        With toschreiber
-            .Formatting = Formatting.Indented
-            .Indentation = 4
-            .WriteStartDocument()
-            .WriteStartElement("KaSim")
-            Dim bl, bl2 As String
-            ' Only the attacker sets in offer are written.
-            For int16 As Short = 0 To offer.Count - 1
-                ' Exactly ten Anzahl and Stufe entries are expected per set.
-                For mw As Short = 0 To 9
-                    bl &= offer.ElementAt(int16).Value.Anzahl(mw) & Chr(2)
-                    bl2 &= offer.ElementAt(int16).Value.Stufe(mw) & Chr(2)
+        Using toschreiber As New XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.Desktop & "\test.xml", ua)
+            With toschreiber
+                .Formatting = Formatting.Indented
+                .Indentation = 4
+                .WriteStartDocument()
+                .WriteStartElement("KaSim")
+                Dim bl, bl2 As String
+                ' Only the attacker sets in offer are written.
+                For int16 As Short = 0 To offer.Count - 1
+                    ' Exactly ten Anzahl and Stufe entries are expected per set.
+                    For mw As Short = 0 To 9
+                        bl &= offer.ElementAt(int16).Value.Anzahl(mw) & Chr(2)
+                        bl2 &= offer.ElementAt(int16).Value.Stufe(mw) & Chr(2)
+                    Next
+                    ' This drops the separator left after the last value.
+                    bl = bl.Trim(Chr(2))
+                    bl2 = bl2.Trim(Chr(2))
+                    .WriteStartElement(idler(offer.ElementAt(int16).Key, True))
+                    .WriteAttributeString("angeg", "nothing")
+                    .WriteAttributeString("angreifer", offer.ElementAt(int16).Value.angreifer)
+                    .WriteAttributeString("art", offer.ElementAt(int16).Value.art(0))
+                    .WriteAttributeString("ew", offer.ElementAt(int16).Value.ew(0))
+                    .WriteAttributeString("Gold", offer.ElementAt(int16).Value.Gold(0))
+                    .WriteAttributeString("Held", offer.ElementAt(int16).Value.Held(0) & Chr(2) & offer.ElementAt(int16).Value.Held(1) & Chr(2) & offer.ElementAt(int16).Value.Held(2))
+                    .WriteAttributeString("Anzahl", bl)
+                    .WriteAttributeString("Stufe", bl2)
+                    ' The buffers are reset so the next set does not inherit this one's values.
+                    bl = Nothing : bl2 = Nothing
+                    .WriteEndElement()
                 Next
-                ' This drops the separator left after the last value.
-                bl = bl.Trim(Chr(2))
-                bl2 = bl2.Trim(Chr(2))
-                .WriteStartElement(offer.ElementAt(int16).Key)
-                .WriteAttributeString("angeg", "nothing")
-                .WriteAttributeString("angreifer", offer.ElementAt(int16).Value.angreifer)
-                .WriteAttributeString("art", offer.ElementAt(int16).Value.art(0))
-                .WriteAttributeString("ew", offer.ElementAt(int16).Value.ew(0))
-                .WriteAttributeString("Gold", offer.ElementAt(int16).Value.Gold(0))
-                .WriteAttributeString("Held", offer.ElementAt(int16).Value.Held(0) & Chr(2) & offer.ElementAt(int16).Value.Held(1) & Chr(2) & offer.ElementAt(int16).Value.Held(2))
-                .WriteAttributeString("Anzahl", bl)
-                .WriteAttributeString("Stufe", bl2)
-                ' The buffers are reset so the next set does not inherit this one's values.
-                bl = Nothing : bl2 = Nothing
                 .WriteEndElement()
-            Next
-            .WriteEndElement()
-            .Close()
-        End With
+                .Close()
+            End With
+        End Using
     End Sub
     Private Sub XMLReader()
         Dim reader As XmlReader
