@@ -39,10 +39,10 @@ Partial Public Class Form1
                 ' when all four are. For example 500 missing at 100 per hour gives 5 hours, which
                 ' becomes 18000 seconds below.
                 Dim StundenArray() As Double = {resvernicht(0) / resprod(0), resvernicht(1) / resprod(1), resvernicht(2) / resprod(2), resvernicht(3) / resprod(3)}
-                ' The seconds are passed as Integer, so at most Integer.MaxValue seconds, about
-                ' 596523 hours, fit into this TimeSpan. When resprod(3) is zero this is skipped
-                ' and zeit keeps its default of zero.
-                zeit = New TimeSpan(0, 0, StundenArray.Max * 60 * 60)
+                ' The seconds are rounded to whole seconds; FromSeconds takes more than the
+                ' Integer.MaxValue seconds (about 596523 hours) that New TimeSpan(0, 0, s) takes. When
+                ' resprod(3) is zero this is skipped and zeit keeps its default of zero.
+                zeit = TimeSpan.FromSeconds(Math.Round(StundenArray.Max * 60 * 60))
             End If
             restag = stufenbest()
             Textbox16.Text = Sprache(292) & NumericUpDown17.Value & ":" & vbNewLine & resvernicht(0) & Sprache(204) & resvernicht(1) & Sprache(205) & resvernicht(2) & Sprache(206) & resvernicht(3) & Sprache(207)
@@ -72,7 +72,7 @@ Partial Public Class Form1
             If resprod(3) <> 0 Then
                 ' Same computation as in the first branch, but the result goes to zeitverbl1.
                 Dim StundenArray() As Double = {resvernicht(0) / resprod(0), resvernicht(1) / resprod(1), resvernicht(2) / resprod(2), resvernicht(3) / resprod(3)}
-                zeitverbl1 = New TimeSpan(0, 0, StundenArray.Max * 60 * 60)
+                zeitverbl1 = TimeSpan.FromSeconds(Math.Round(StundenArray.Max * 60 * 60))
             End If
             Textbox16.Text = Sprache(260) & NumericUpDown18.Value & Sprache(261) & ComboBox10.SelectedItem & Sprache(262) & vbCrLf & resvernicht(0) & Sprache(204) & resvernicht(1) & Sprache(205) & resvernicht(2) & Sprache(206) & resvernicht(3) & Sprache(207)
             Textbox16.AppendText(vbNewLine & vbNewLine)
@@ -107,7 +107,7 @@ Partial Public Class Form1
         stundenverbl = (reslager.Sum - reskosten.Sum) / (-1 * resprod.Sum)
         ' zeitverbl1 is reused here. The value from the Else branch has already been written out
         ' and is replaced.
-        zeitverbl1 = New TimeSpan(0, 0, stundenverbl * 3600)
+        zeitverbl1 = TimeSpan.FromSeconds(Math.Round(stundenverbl * 3600))
 
         Dim resdurchsvergangezeit As Long() = New Long(3) {}
         ' Stock after stundenverbl hours minus cost. A negative value is still missing and a

@@ -107,6 +107,9 @@ Public Class RechnerTests
         Assert.Equal(S(174), f.TextBox10.Text)
         f.Button4.PerformClick() : f.Button25.PerformClick()
         Assert.StartsWith(S(292) & "1:" & vbLf & "40" & S(204), f.Textbox16.Text.Replace(vbCr, ""))
+        ' Level 20 with the production the fields start with (1 an hour) waits 1704565 hours for the clay.
+        f.NumericUpDown17.Value = 20 : f.Button25.PerformClick()
+        Assert.Contains(S(256) & "71023" & S(164) & "13:0:0" & S(165), f.Textbox16.Text)
         Schliessen(f)
     End Sub
 
