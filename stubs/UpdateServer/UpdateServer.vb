@@ -27,11 +27,6 @@ Public Class Server
     End Sub
 
     Protected Overrides Sub Bearbeiten(ByVal ns As Stream, ByVal kopf As String)
-        Bereitstellen(ns, kopf, zertifikat Is Nothing)
-    End Sub
-
-    ' dateien: whether files are served on this stream (plain without a certificate, else only in the tunnel).
-    Private Sub Bereitstellen(ByVal ns As Stream, ByVal kopf As String, ByVal dateien As Boolean)
         ' Request line: Methode Ziel Version; the target is either /pfad or http://host/pfad.
         Dim teile() As String = kopf.Split({vbCrLf}, StringSplitOptions.None)(0).Split(" "c)
         If teile.Length = 3 AndAlso teile(0) = "CONNECT" AndAlso zertifikat IsNot Nothing Then
@@ -40,12 +35,13 @@ Public Class Server
             Using tls As New SslStream(ns)
                 tls.AuthenticateAsServer(zertifikat)
                 Dim innen As String = KopfLesen(tls)
-                If innen IsNot Nothing Then Bereitstellen(tls, innen, True)
+                If innen IsNot Nothing Then Bearbeiten(tls, innen)
             End Using
             Exit Sub
         End If
+        ' Files go out as plain http without a certificate, else only inside the tunnel.
         Dim datei As String = Nothing
-        If dateien AndAlso teile.Length = 3 AndAlso teile(0) = "GET" Then datei = DateiZu(Pfad(teile(1)))
+        If (zertifikat Is Nothing OrElse TypeOf ns Is SslStream) AndAlso teile.Length = 3 AndAlso teile(0) = "GET" Then datei = DateiZu(Pfad(teile(1)))
         If datei Is Nothing Then
             Dim text() As Byte = Encoding.ASCII.GetBytes("Not Found")
             Senden(ns, "404 Not Found", "text/plain", text.Length)
