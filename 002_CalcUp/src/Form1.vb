@@ -25,10 +25,10 @@ Public Class Form1
         Label5.Text = Version_am_Server
         If New Version(Version_am_Server) > New Version(Version_am_PC) Then
             Label1.Text = "Neue Version verfügbar:"
-            Panel1.Visible = CBool(1)
+            Panel1.Visible = True
         Else
             Label1.Text = "Ihre Version ist bereits aktuell"
-            Button2.Enabled = CBool(0)
+            Button2.Enabled = False
         End If
     End Sub
     Private Function Updatecheck() As String
@@ -60,7 +60,7 @@ Public Class Form1
             Label9.Text = "Erfolgreich!"
             Label7.Text = Label9.Text
             Button1.Text = "Schließen"
-            Button2.Enabled = CBool(0)
+            Button2.Enabled = False
         Catch ex As Exception
             MsgBox("Es trat ein Fehler auf! Schicken Sie bitte die Informationen aus der Err_Log.txt-Datei im Verzeichnis dieses Programmes an support@calc-updates.example, um Support zu erhalten.")
             My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\Err_log.txt", ex.ToString, False)

@@ -6,12 +6,9 @@
 ' tunnel a client asks for with CONNECT, as https; the client must trust that certificate.
 ' Usage: UpdateServer.exe <folder> [port [certificate.pfx]]
 Imports System.IO
-Imports System.Net
 Imports System.Net.Security
-Imports System.Net.Sockets
 Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
-Imports System.Threading
 
 Public Class Server
     Inherits HttpStandIn
