@@ -8,19 +8,22 @@ Partial Public Class Form1
 
 
     'Datenbankverbindung
+    ''' <summary>
+    ''' Daten.mdb must sit beside the executable. The Jet 4.0 provider exists only for 32-bit
+    ''' processes, so the program must run as x86.
+    ''' </summary>
+    Dim datenbank As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & My.Application.Info.DirectoryPath & "\Daten.mdb; Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;")
     'Feldvariable der Dörfer (v0.1.0)
+    Dim Dorfer As New List(Of Long())
 
     'auswahl eines items aus der combobox der kämpfertabellen
     Private auswahl As Object
 
     'verteidigungs und angriffsbewertung (v0.0.5)
+    Dim deffer As New Dictionary(Of String, kampfsatz)
+    Dim offer As New Dictionary(Of String, kampfsatz)
+    Dim aktdeffer As New Dictionary(Of String, kampfsatz)
    
-    ''' <summary>
-    ''' None of the fields in this class has an initializer, so every dictionary, list and array
-    ''' declared here is Nothing until other code assigns it, and reading one earlier throws a
-    ''' NullReferenceException. This field holds a single kampfsatz, unlike deffer, offer and
-    ''' aktdeffer above, which map String keys to kampfsatz values.
-    ''' </summary>
     Private aktoff As kampfsatz
    
     ''' <summary>
@@ -38,28 +41,49 @@ Partial Public Class Form1
     Private deffp As Int64
 
     'variable für die spracheinträge
+    Public Sprache As New List(Of String)
 
     'Gebäudenummern
+    Dim gebs As New List(Of Integer())
 
     'Sprache des websiteauszuges
     Private glospra As String
 
     'Truppentabelle für webseite - HT+E1+E2
+    Dim Truppen As New List(Of String())
     'Truppensätze für t4 + extra
+    Dim t4trupps As New List(Of String())
     'kulturpunkte der Dörfer:
+    Dim kultdorf As New Dictionary(Of String, Short())
     'aktuelle sprache
     Private aktlang As String
     'sicherung vor Excepts
+    Dim sicherung As Boolean = False
     'Kleinst Bearbeitungs / Ausschaltflag
+    Dim bearb As Boolean = False
 
     'werte für feste
+    ''' <summary>
+    ''' VB gives the upper bound, so this holds 20 entries (0 to 19); grofest holds 10 and the res
+    ''' arrays four each.
+    ''' </summary>
+    Dim kleifest(19) As Integer
+    Dim grofest(9) As Integer
 
 
     'Umzugsplaner-Variablen
+    Dim reskosten(3) As Long
+    Dim reslager(3) As Long
+    Dim resprod(3) As Long
 
     'aktuelle Dorfinfos bzgl. Ressourcen
+    Dim resdorf As New Dictionary(Of String, Long())
+    Dim stoppa As Boolean = False
 
     'Info
+    Dim allis As New List(Of String())
+    Dim servli As New List(Of String)
+    Dim trupinfs As New Dictionary(Of String, String)
 
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer

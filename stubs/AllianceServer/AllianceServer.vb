@@ -1,6 +1,6 @@
 ' Stand-in for the alliance server: the PHP script <server address>/Truppen/Calculadora.php with
 ' its MySQL database that the users set up themselves. It takes the form POSTs of verb() in
-' Form1.12.vb, picks the action by the field Modus and keeps alliances, players and troops in
+' Form1.Truppentool.vb, picks the action by the field Modus and keeps alliances, players and troops in
 ' memory while it runs. Replies are plain UTF-8 text; any other path gets 404.
 ' It listens on 127.0.0.1 only.
 ' Usage: AllianceServer.exe [--port N] [--password PW | --settings FILE]

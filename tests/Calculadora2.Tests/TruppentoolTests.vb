@@ -176,7 +176,7 @@ Public Class TruppentoolTests
         Schliessen(f)
     End Sub
 
-    ' Fehler: Form1.5.vb:170-183 entfernt den Eintrag nur aus allis, nicht aus ComboBox13.
+    ' Fehler, den dieser Test fängt: xmlakt (Form1.Speichern.vb) entfernte den Eintrag nur aus allis, nicht aus ComboBox13.
     <Fact>
     Public Sub NachNeustartOhneMittlerenEintrag()
         Dim f = Starten()
