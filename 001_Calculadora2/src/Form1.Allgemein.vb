@@ -64,10 +64,10 @@ Partial Public Class Form1
         End If
 
         For i As Int16 = 1 To 10
-            Dim Bilding As PictureBox
-            Bilding = Me.GroupBox1.Controls("AP" & i)
+            Dim bild As PictureBox
+            bild = Me.GroupBox1.Controls("AP" & i)
             ' + binds before &, so index 2 with i=3 loads resource "_23".
-            Bilding.Image = My.Resources.ResourceManager.GetObject("_" & (Me.ComboBox1.SelectedIndex * 10) + i)
+            bild.Image = My.Resources.ResourceManager.GetObject("_" & (Me.ComboBox1.SelectedIndex * 10) + i)
         Next
         aktoff.art(0) = Me.ComboBox1.SelectedIndex
 
@@ -75,31 +75,31 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        Dim tempsatz As kampfsatz = offer.Item(Me.ComboBox2.SelectedItem)
-        tempsatz.art(0) = Me.ComboBox1.SelectedIndex
+        Dim satz As kampfsatz = offer.Item(Me.ComboBox2.SelectedItem)
+        satz.art(0) = Me.ComboBox1.SelectedIndex
 
 
     End Sub
 
     Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
-        Dim tempsatz As kampfsatz
+        Dim satz As kampfsatz
         If Me.ComboBox3.SelectedItem Is Nothing Then
             Exit Sub
         End If
 
         For i As Int16 = 1 To 10
-            Dim Bilding As PictureBox
-            Bilding = Me.GroupBox2.Controls("VP" & i)
-            Bilding.Image = My.Resources.ResourceManager.GetObject("_" & (Me.ComboBox4.SelectedIndex * 10) + i)
+            Dim bild As PictureBox
+            bild = Me.GroupBox2.Controls("VP" & i)
+            bild.Image = My.Resources.ResourceManager.GetObject("_" & (Me.ComboBox4.SelectedIndex * 10) + i)
         Next
 
-        tempsatz = Me.deffer.Item(Me.ComboBox3.SelectedItem)
-        tempsatz.art(0) = Me.ComboBox4.SelectedIndex
+        satz = Me.deffer.Item(Me.ComboBox3.SelectedItem)
+        satz.art(0) = Me.ComboBox4.SelectedIndex
 
         ' The same key is updated in both deffer and aktdeffer.
         If aktdeffer.ContainsKey(Me.ComboBox3.SelectedItem) Then
-            tempsatz = Me.aktdeffer.Item(Me.ComboBox3.SelectedItem)
-            tempsatz.art(0) = Me.ComboBox4.SelectedIndex
+            satz = Me.aktdeffer.Item(Me.ComboBox3.SelectedItem)
+            satz.art(0) = Me.ComboBox4.SelectedIndex
         End If
     End Sub
 
@@ -113,7 +113,7 @@ Partial Public Class Form1
 
         Dim W1, W2, LV As Integer
         Dim W4, ENM, NM0, Schaden1 As Double
-        Dim Text As String
+        Dim ergebnis As String
         W1 = NumericUpDown_1.Value
         W2 = NumericUpDown_2.Value
         W4 = 1.029542
@@ -141,17 +141,17 @@ Partial Public Class Form1
         Application.DoEvents()
 
         If W2 * 20 * W4 ^ NumericUpDown_4.Value > W1 * 35 * ENM ^ NumericUpDown_3.Value Or werte >= W1 Then
-            Text = Sprache(115)
+            ergebnis = Sprache(115)
         Else
-            Text = Sprache(116) & W1 - werte & Sprache(117)
+            ergebnis = Sprache(116) & W1 - werte & Sprache(117)
         End If
-        Text = Text & vbCrLf & vbCrLf
+        ergebnis = ergebnis & vbCrLf & vbCrLf
 
         ' With the example inputs, 100*35/20 gives 175. A larger Schaden1 lowers this through its
         ' 2/3 power.
         LV = W1 * 35 * ENM ^ NumericUpDown_3.Value / (20 * W4 ^ NumericUpDown_4.Value) / (Schaden1 ^ ((1 / 3) * 2))
-        Text = Text & Sprache(118) & LV & Sprache(119)
-        Text = Text & vbCrLf & vbCrLf
+        ergebnis = ergebnis & Sprache(118) & LV & Sprache(119)
+        ergebnis = ergebnis & vbCrLf & vbCrLf
 
         Dim angriffe As Int32
         ' This rounds the attack count up: with the same inputs, 50*20/35 = 28.57 gives 29.
@@ -163,9 +163,9 @@ Partial Public Class Form1
         ' One attack is added when the losses reach the count or the defender outweighs that many
         ' attackers. For 29 attackers, 1000 against 29*35 = 1015 adds none.
         If werte2 >= angriffe Or W2 * 20 * W4 ^ NumericUpDown_4.Value > angriffe * 35 * ENM ^ NumericUpDown_3.Value Then angriffe += 1
-        Text = Text & Sprache(120) & angriffe & Sprache(121)
+        ergebnis = ergebnis & Sprache(120) & angriffe & Sprache(121)
 
-        Me.TextBox65.Text = Text
+        Me.TextBox65.Text = ergebnis
 
         Me.ToolStripStatusLabel1.Text = Sprache(50)
         Me.ToolStripProgressBar1.Value = 100
@@ -180,7 +180,7 @@ Partial Public Class Form1
         Application.DoEvents()
 
         Dim Level As Int16
-        Dim Text As String
+        Dim ergebnis As String
 
         Dim techl1 As Int16
         techl1 = Me.NumericUpDown_04.Value
@@ -210,25 +210,25 @@ Partial Public Class Form1
         Application.DoEvents()
 
         If rLCP = 0 Then
-            Text = Sprache(122) & minLCP & Sprache(123)
+            ergebnis = Sprache(122) & minLCP & Sprache(123)
         End If
 
         ' When both inputs are 0, this text replaces the one set just above.
         If W2 = 0 Then
-            Text = Sprache(124) & Level & Sprache(125)
+            ergebnis = Sprache(124) & Level & Sprache(125)
         End If
 
         If rLCP > 0 And W2 > 0 Then
 
             If Level >= W2 Then
-                Text = Sprache(126)
+                ergebnis = Sprache(126)
             Else
-                Text = Sprache(127)
+                ergebnis = Sprache(127)
             End If
-            Text = Text & vbCrLf & vbCrLf & Sprache(128) & Level & Sprache(129) & minLCP & Sprache(130)
+            ergebnis = ergebnis & vbCrLf & vbCrLf & Sprache(128) & Level & Sprache(129) & minLCP & Sprache(130)
         End If
 
-        Me.TextBox64.Text = Text
+        Me.TextBox64.Text = ergebnis
 
         Me.ToolStripStatusLabel1.Text = Sprache(50)
         Me.ToolStripProgressBar1.Value = 100
@@ -333,15 +333,15 @@ Partial Public Class Form1
         Me.datenbank.Open()
         reader = befragen.ExecuteReader()
         While reader.Read()
-            Dim temp As Object = reader.GetValue(0)
-            Dim temp2 As String
-            If temp IsNot DBNull.Value Then
-                temp2 = temp
+            Dim wert As Object = reader.GetValue(0)
+            Dim eintrag As String
+            If wert IsNot DBNull.Value Then
+                eintrag = wert
             Else
                 ' DBNull becomes an empty text, so every ID still keeps its position.
-                temp2 = ""
+                eintrag = ""
             End If
-            Sprache.Add(temp2)
+            Sprache.Add(eintrag)
         End While
         Me.datenbank.Close()
         ' This runs only after Sprache has been refilled.

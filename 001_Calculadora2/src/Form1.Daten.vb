@@ -18,8 +18,8 @@ Partial Public Class Form1
         Dim wasl As New List(Of String)
         If parsen Then
             wasl.Add("")
-            For int16 As Short = 0 To was.Count - 1
-                wasl(0) &= trenner & was(int16)
+            For i As Short = 0 To was.Count - 1
+                wasl(0) &= trenner & was(i)
             Next
             If was.Count > 0 Then wasl(0) = wasl(0).Substring(1)
         Else
@@ -42,12 +42,12 @@ Partial Public Class Form1
         Dim wert As String
         Dim tr = was.Trim("_")
         If verschl Then
-            For iw16 As Short = 0 To was.Count - 1
-                wert &= "_" & Asc(was(iw16))
+            For i As Short = 0 To was.Count - 1
+                wert &= "_" & Asc(was(i))
             Next
         Else
-            For iw As Short = 0 To tr.Split("_").Count - 1
-                wert &= Chr(tr.Split("_")(iw))
+            For i As Short = 0 To tr.Split("_").Count - 1
+                wert &= Chr(tr.Split("_")(i))
             Next
         End If
         Return wert
@@ -95,8 +95,8 @@ Partial Public Class Form1
         End If
 
         Dim knoten As XmlNode = doc.SelectSingleNode("/Calculadora/KaSim[1]")
-        For int16 As Short = 0 To knoten.ChildNodes.Count - 1
-            Dim knoto As XmlNode = knoten.ChildNodes(int16)
+        For i As Short = 0 To knoten.ChildNodes.Count - 1
+            Dim knoto As XmlNode = knoten.ChildNodes(i)
             Dim ka As New kampfsatz
             ka.angreifer = knoto.Attributes("angreifer").Value
             ' An empty angeg leaves ka.angeg unassigned instead of failing in CBool; ka starts empty
@@ -132,13 +132,12 @@ Partial Public Class Form1
 
         'Kulturpunkte
         knoten = doc.SelectSingleNode("/Calculadora/Kultur[1]")
-        For int16 As Short = 0 To knoten.ChildNodes.Count - 1
-            Dim ccc As New List(Of Short)
-            ccc.Clear()
-            For in2 = 0 To knoten.ChildNodes(int16).Attributes("Anzahl").Value.Split(Chr(2)).Count - 1
-                ccc.Add(Val(knoten.ChildNodes(int16).Attributes("Anzahl").Value.Split(Chr(2))(in2)))
+        For i As Short = 0 To knoten.ChildNodes.Count - 1
+            Dim stufen As New List(Of Short)
+            For j = 0 To knoten.ChildNodes(i).Attributes("Anzahl").Value.Split(Chr(2)).Count - 1
+                stufen.Add(Val(knoten.ChildNodes(i).Attributes("Anzahl").Value.Split(Chr(2))(j)))
             Next
-            kultdorf.Add(idler(knoten.ChildNodes(int16).Name, False), ccc.ToArray)
+            kultdorf.Add(idler(knoten.ChildNodes(i).Name, False), stufen.ToArray)
         Next
 
         'Wegezeitrechnung
@@ -155,35 +154,35 @@ Partial Public Class Form1
         'Rohstoffspeicher
         knoten = doc.SelectSingleNode("/Calculadora/Ressie[1]")
         If knoten IsNot Nothing Then
-            For int16 As Short = 0 To knoten.ChildNodes.Count - 1
-                ComboBox8.Items.Add(idler(knoten.ChildNodes(int16).Name, False))
+            For i As Short = 0 To knoten.ChildNodes.Count - 1
+                ComboBox8.Items.Add(idler(knoten.ChildNodes(i).Name, False))
                 ' Storage and production are joined with Chr(2) into one Long array, storage
                 ' values first. For example, Lager "800·800" and Produktion "30·40" give {800,
                 ' 800, 30, 40}. A non-numeric part makes the implicit conversion throw.
-                Dim wasd = knoten.ChildNodes(int16).Attributes("Lager").Value & Chr(2) & knoten.ChildNodes(int16).Attributes("Produktion").Value
-                Dim ca = wasd.Split(Chr(2))
+                Dim werte = knoten.ChildNodes(i).Attributes("Lager").Value & Chr(2) & knoten.ChildNodes(i).Attributes("Produktion").Value
+                Dim ca = werte.Split(Chr(2))
                 Dim res(ca.Count - 1) As Long
-                For c31 As Short = 0 To ca.Count - 1
-                    res(c31) = ca(c31)
+                For j As Short = 0 To ca.Count - 1
+                    res(j) = ca(j)
                 Next
-                resdorf.Add(idler(knoten.ChildNodes(int16).Name, False), res)
+                resdorf.Add(idler(knoten.ChildNodes(i).Name, False), res)
             Next
         End If
 
         'Truppen
         knoten = doc.SelectSingleNode("/Calculadora/Truppen[1]")
         If knoten IsNot Nothing Then
-            For int16 As Short = 0 To knoten.ChildNodes.Count - 1
+            For i As Short = 0 To knoten.ChildNodes.Count - 1
                 ' The server list lives under the encoded name "serlis". Every other child of
                 ' Truppen is read as an alliance, so that name must not be used for an alliance.
-                If knoten.ChildNodes(int16).Name = idler("serlis") Then
-                    servli.AddRange(knoten.ChildNodes(int16).Attributes("Server").Value.Split(Chr(2)))
-                    ComboBox17.Items.AddRange(knoten.ChildNodes(int16).Attributes("Server").Value.Split(Chr(2)))
-                    ComboBox18.Items.AddRange(knoten.ChildNodes(int16).Attributes("Server").Value.Split(Chr(2)))
+                If knoten.ChildNodes(i).Name = idler("serlis") Then
+                    servli.AddRange(knoten.ChildNodes(i).Attributes("Server").Value.Split(Chr(2)))
+                    ComboBox17.Items.AddRange(knoten.ChildNodes(i).Attributes("Server").Value.Split(Chr(2)))
+                    ComboBox18.Items.AddRange(knoten.ChildNodes(i).Attributes("Server").Value.Split(Chr(2)))
                     Continue For
                 End If
-                allis.Add(knoten.ChildNodes(int16).Attributes("Daten").Value.Split(Chr(2)))
-                ComboBox13.Items.Add(idler(knoten.ChildNodes(int16).Name, False))
+                allis.Add(knoten.ChildNodes(i).Attributes("Daten").Value.Split(Chr(2)))
+                ComboBox13.Items.Add(idler(knoten.ChildNodes(i).Name, False))
             Next
         End If
 
@@ -194,34 +193,34 @@ Partial Public Class Form1
     ''' </summary>
     Private Function array64konvert(ByVal was() As String) As Long()
         Dim neu(was.Count - 1) As Long
-        For int16 As Short = 0 To was.Count - 1
-            neu(int16) = Val(was(int16))
+        For i As Short = 0 To was.Count - 1
+            neu(i) = Val(was(i))
         Next
         Return neu
     End Function
     Private Function array16konvert(ByVal was() As String) As Int16()
         Dim neu(was.Count - 1) As Int16
-        For int16 As Short = 0 To was.Count - 1
-            neu(int16) = Val(was(int16))
+        For i As Short = 0 To was.Count - 1
+            neu(i) = Val(was(i))
         Next
         Return neu
     End Function
     Private Sub xmlers()
         Dim element As XmlElement
-        Dim dokament As New XmlDocument
-        element = dokament.CreateElement("Calculadora")
-        dokament.AppendChild(element)
-        element = dokament.CreateElement("KaSim")
-        dokament.DocumentElement.AppendChild(element)
-        element = dokament.CreateElement("Kultur")
-        dokament.DocumentElement.AppendChild(element)
-        element = dokament.CreateElement("WegZeit")
-        dokament.DocumentElement.AppendChild(element)
-        element = dokament.CreateElement("Truppen")
-        dokament.DocumentElement.AppendChild(element)
-        element = dokament.CreateElement("Global")
-        dokament.DocumentElement.AppendChild(element)
-        dokament.Save("Speicher.xml")
+        Dim dokument As New XmlDocument
+        element = dokument.CreateElement("Calculadora")
+        dokument.AppendChild(element)
+        element = dokument.CreateElement("KaSim")
+        dokument.DocumentElement.AppendChild(element)
+        element = dokument.CreateElement("Kultur")
+        dokument.DocumentElement.AppendChild(element)
+        element = dokument.CreateElement("WegZeit")
+        dokument.DocumentElement.AppendChild(element)
+        element = dokument.CreateElement("Truppen")
+        dokument.DocumentElement.AppendChild(element)
+        element = dokument.CreateElement("Global")
+        dokument.DocumentElement.AppendChild(element)
+        dokument.Save("Speicher.xml")
 
     End Sub
     Private Sub XMLWriter()
@@ -234,22 +233,22 @@ Partial Public Class Form1
                 .WriteStartElement("KaSim")
                 Dim bl, bl2 As String
                 ' Only the attacker sets in offer are written.
-                For int16 As Short = 0 To offer.Count - 1
+                For i As Short = 0 To offer.Count - 1
                     ' Exactly ten Anzahl and Stufe entries are expected per set.
                     For mw As Short = 0 To 9
-                        bl &= offer.ElementAt(int16).Value.Anzahl(mw) & Chr(2)
-                        bl2 &= offer.ElementAt(int16).Value.Stufe(mw) & Chr(2)
+                        bl &= offer.ElementAt(i).Value.Anzahl(mw) & Chr(2)
+                        bl2 &= offer.ElementAt(i).Value.Stufe(mw) & Chr(2)
                     Next
                     ' This drops the separator left after the last value.
                     bl = bl.Trim(Chr(2))
                     bl2 = bl2.Trim(Chr(2))
-                    .WriteStartElement(idler(offer.ElementAt(int16).Key, True))
+                    .WriteStartElement(idler(offer.ElementAt(i).Key, True))
                     .WriteAttributeString("angeg", "nothing")
-                    .WriteAttributeString("angreifer", offer.ElementAt(int16).Value.angreifer)
-                    .WriteAttributeString("art", offer.ElementAt(int16).Value.art(0))
-                    .WriteAttributeString("ew", offer.ElementAt(int16).Value.ew(0))
-                    .WriteAttributeString("Gold", offer.ElementAt(int16).Value.Gold(0))
-                    .WriteAttributeString("Held", offer.ElementAt(int16).Value.Held(0) & Chr(2) & offer.ElementAt(int16).Value.Held(1) & Chr(2) & offer.ElementAt(int16).Value.Held(2))
+                    .WriteAttributeString("angreifer", offer.ElementAt(i).Value.angreifer)
+                    .WriteAttributeString("art", offer.ElementAt(i).Value.art(0))
+                    .WriteAttributeString("ew", offer.ElementAt(i).Value.ew(0))
+                    .WriteAttributeString("Gold", offer.ElementAt(i).Value.Gold(0))
+                    .WriteAttributeString("Held", offer.ElementAt(i).Value.Held(0) & Chr(2) & offer.ElementAt(i).Value.Held(1) & Chr(2) & offer.ElementAt(i).Value.Held(2))
                     .WriteAttributeString("Anzahl", bl)
                     .WriteAttributeString("Stufe", bl2)
                     ' The buffers are reset so the next set does not inherit this one's values.
@@ -288,13 +287,13 @@ Partial Public Class Form1
         kasimdorfex()
     End Sub
     Private Sub datenbankerst()
-        Dim dattes As ADOX.Catalog
-        dattes = New ADOX.CatalogClass
+        Dim katalog As ADOX.Catalog
+        katalog = New ADOX.CatalogClass
 
         Dim datenquelle As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.DirectoryPath & "/Daten.mdb; Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
 
-        dattes.Create(datenquelle)
-        dattes = Nothing
+        katalog.Create(datenquelle)
+        katalog = Nothing
 
         datenbank.Open()
         ' datenbank is only opened here, so it must already point at the file just created,
@@ -304,24 +303,24 @@ Partial Public Class Form1
 
         ' This drops the first decoded character. Records are separated by Chr(2) and fields by
         ' Chr(1).
-        Dim a1 = System.Text.Encoding.UTF8.GetString(My.Resources.Truppen).Substring(1)
-        Dim b() = (a1.Split(Chr(2)))
-        For int16 As Short = 0 To b.Count - 1
+        Dim inhalt = System.Text.Encoding.UTF8.GetString(My.Resources.Truppen).Substring(1)
+        Dim saetze() = inhalt.Split(Chr(2))
+        For i As Short = 0 To saetze.Count - 1
             befehl.CommandText = "Insert Into Truppen Values ("
-            Dim hi() = b(int16).Split(Chr(1))
-            For int162 As Short = 0 To hi.Count - 1
+            Dim felder() = saetze(i).Split(Chr(1))
+            For j As Short = 0 To felder.Count - 1
                 ' Empty fields become 0 so the value list stays valid SQL.
-                If hi(int162) = "" Then hi(int162) = 0
+                If felder(j) = "" Then felder(j) = 0
                 ' Fields 1 and 12 fill the text columns name and Volk. They are quoted with
                 ' doubled apostrophes, and all other fields are inserted as written.
-                If int162 = 1 Or int162 = 12 Then
-                    befehl.CommandText &= "'" & hi(int162).Replace("'", "''") & "', "
+                If j = 1 Or j = 12 Then
+                    befehl.CommandText &= "'" & felder(j).Replace("'", "''") & "', "
                 Else
-                    befehl.CommandText &= hi(int162) & ", "
+                    befehl.CommandText &= felder(j) & ", "
                 End If
             Next
             ' This removes the trailing ", " left by the loop.
-            befehl.CommandText = befehl.CommandText.TrimEnd(Chr(32), Chr(44)) & ");"
+            befehl.CommandText = befehl.CommandText.TrimEnd(" "c, ","c) & ");"
             befehl.ExecuteNonQuery()
         Next
         ' Gebäude (ID, four costs, highest level) and Sonder (ID, four costs) come from resources in
@@ -361,13 +360,13 @@ Partial Public Class Form1
         Catch ex As Exception
 
         End Try
-        Dim a1 = System.Text.Encoding.UTF8.GetString(text).Substring(1)
-        Dim b() = (a1.Split(Chr(2)))
+        Dim inhalt = System.Text.Encoding.UTF8.GetString(text).Substring(1)
+        Dim saetze() = inhalt.Split(Chr(2))
         ' Index 0 is skipped because it holds the language name, not a text.
-        For int16 As Short = 1 To b.Count - 1
+        For i As Short = 1 To saetze.Count - 1
             ' OleDb binds "?" placeholders by position, so the parameter name has no effect.
             befehl2 = New OleDbCommand("Insert Into Sprache ( " & name & ") values(?);", datenbank)
-            befehl2.Parameters.AddWithValue("@text", b(int16))
+            befehl2.Parameters.AddWithValue("@text", saetze(i))
             befehl2.ExecuteNonQuery()
         Next
         datenbank.Close()

@@ -48,14 +48,14 @@ Partial Public Class Form1
             ud = Kulturpunkterechner.Controls.Item("K" & index)
             auftr.Add(Convert.ToInt16(ud.Value))
         Next
-        Dim Index2 As Integer = 1
+        Dim nummer As Integer = 1
         ' Picks the first unused numeric suffix. With 1 and 2 taken it uses 3.
-        While kultdorf.ContainsKey(Sprache(131) & Index2)
-            Index2 += 1
+        While kultdorf.ContainsKey(Sprache(131) & nummer)
+            nummer += 1
         End While
-        kultdorf.Add(Sprache(131) & Index2, auftr.ToArray)
-        ComboBox6.Items.Add(Sprache(131) & Index2)
-        ComboBox6.SelectedItem = Sprache(131) & Index2
+        kultdorf.Add(Sprache(131) & nummer, auftr.ToArray)
+        ComboBox6.Items.Add(Sprache(131) & nummer)
+        ComboBox6.SelectedItem = Sprache(131) & nummer
     End Sub
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
@@ -168,21 +168,22 @@ Partial Public Class Form1
             If index < 11 Then grofest(index - 1) = 0
         Next
         Dim gold2 As Double = nextExtra - rohst
-        Dim wood As Int16 = Convert.ToInt16(NumericUpDown8.Value)
+        Dim genauigkeit As Int16 = Convert.ToInt16(NumericUpDown8.Value)
         Dim time As Double
 
         ' With no levels entered there is nothing to simulate. Both times then fall back to the
         ' plain waiting time.
-        If anzahl = 0 Then GoTo äää
+        If anzahl = 0 Then GoTo ausgabe
         '#Aufwertung eingebaut
         '################# Aufwertungszeitpunkte setzten ################################################
         If CheckBox5.Checked Then
-            ' Each step advances the clock by wood seconds and takes off what daily production
-            ' covers in that time. Example: 8640 points a day with wood 10 removes 1 point per
-            ' step. wood must be above zero, or running festivals never count down.
+            ' Each step advances the clock by genauigkeit seconds and takes off what daily
+            ' production covers in that time. Example: 8640 points a day with genauigkeit 10
+            ' removes 1 point per step. genauigkeit must be above zero, or running festivals never
+            ' count down.
             Do Until gold2 <= 0
-                time += wood
-                gold2 -= kultPunkte / 24 / 60 / 60 * wood
+                time += genauigkeit
+                gold2 -= kultPunkte / 24 / 60 / 60 * genauigkeit
                 For index3 As Int32 = 20 To 1 Step -1
                     Dim ud As NumericUpDown = Kulturpunkterechner.Controls("K" & index3)
                     'suche freien Punkt
@@ -190,7 +191,7 @@ Partial Public Class Form1
                         ' Each entry is the time left on a festival already running at that level.
                         ' Zero means the level is free.
                         If vorh(index3 - 1)(index4).TotalSeconds > 0 Then
-                            vorh(index3 - 1)(index4) -= New TimeSpan(0, 0, wood)
+                            vorh(index3 - 1)(index4) -= New TimeSpan(0, 0, genauigkeit)
                         ElseIf gold2 >= 500 + Val(kleinwer(index3 - 1)) * kultPunkte Then
                             gold2 -= 500
                             kleifest(index3 - 1) += 1
@@ -227,8 +228,8 @@ schluss:
         Windows.Forms.Application.DoEvents()
         If CheckBox5.Checked Then
             Do Until gold2 <= 0
-                time += wood
-                gold2 -= kultPunkte / 24 / 60 / 60 * wood
+                time += genauigkeit
+                gold2 -= kultPunkte / 24 / 60 / 60 * genauigkeit
                 ' The large pass only uses K11–K20. It maps them to vorh 10–19, grosswer 0–9 and
                 ' grofest 0–9.
                 For index3 As Int32 = 9 To 0 Step -1
@@ -236,7 +237,7 @@ schluss:
                     'suche freien Punkt
                     For index4 As Int32 = 0 To Val(ud.Value) - 1
                         If vorh(10 + index3)(index4).TotalSeconds > 0 Then
-                            vorh(10 + index3)(index4) -= New TimeSpan(0, 0, wood)
+                            vorh(10 + index3)(index4) -= New TimeSpan(0, 0, genauigkeit)
                         ElseIf gold2 >= 2000 + Val(grosswer(index3)) * kultPunkte Then
                             gold2 -= 2000
                             grofest(index3) += 1
@@ -248,13 +249,13 @@ schluss:
                             grofest(index3) += 1
                             ' A final large festival ends the simulation and jumps straight to the
                             ' output.
-                            GoTo äää
+                            GoTo ausgabe
                         End If
                     Next
                 Next
             Loop
         End If
-äää:
+ausgabe:
         Dim gldZeit2 As New TimeSpan(0, 0, Math.Round(time))
         Dim goldZeit As New TimeSpan(0, 0, Math.Round(rohstTime * 60 * 60 * 24))
         ' A result of zero, or one no faster than plain production, falls back to the plain

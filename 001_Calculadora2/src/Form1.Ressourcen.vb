@@ -80,10 +80,10 @@ Partial Public Class Form1
         befehl.Parameters.AddWithValue("?", ComboBox9.SelectedIndex + 1)
         datenbank.Open()
         befehl.Connection = datenbank
-        Dim len As OleDbDataReader = befehl.ExecuteReader
-        len.Read()
+        Dim reader As OleDbDataReader = befehl.ExecuteReader
+        reader.Read()
         For i As Short = 0 To 3
-            kos(i) = len.GetValue(i + 1)
+            kos(i) = reader.GetValue(i + 1)
         Next
         datenbank.Close()
         Dim ust As Short = 1
@@ -127,11 +127,11 @@ Partial Public Class Form1
             l += 1
         End While
         ComboBox8.Items.Add(Sprache.Item(131) & " " & l)
-        Dim hast As Short = 0
-        If RadioButton9.Checked = True Then hast = 1
+        Dim t35 As Short = 0
+        If RadioButton9.Checked = True Then t35 = 1
         ' Layout: 0–3 come from NumericUpDown9–12, 4–7 from 13–16, 8 from 24, and 9 is 1 when
         ' RadioButton9 is checked, else 0.
-        resdorf.Add(Sprache.Item(131) & " " & l, New Long() {NumericUpDown9.Value, NumericUpDown10.Value, NumericUpDown11.Value, NumericUpDown12.Value, NumericUpDown13.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown16.Value, NumericUpDown24.Value, hast})
+        resdorf.Add(Sprache.Item(131) & " " & l, New Long() {NumericUpDown9.Value, NumericUpDown10.Value, NumericUpDown11.Value, NumericUpDown12.Value, NumericUpDown13.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown16.Value, NumericUpDown24.Value, t35})
         ' Selecting the item raises ComboBox8_SelectedIndexChanged, which loads the stored values
         ' back into the controls.
         ComboBox8.SelectedItem = Sprache.Item(131) & " " & l
@@ -165,10 +165,10 @@ Partial Public Class Form1
         befehl.Parameters.AddWithValue("?", ComboBox9.SelectedIndex + 1)
         datenbank.Open()
         befehl.Connection = datenbank
-        Dim len As OleDbDataReader = befehl.ExecuteReader
-        len.Read()
+        Dim reader As OleDbDataReader = befehl.ExecuteReader
+        reader.Read()
         ' Column 5 of Gebäude is the highest level of the building.
-        NumericUpDown17.Maximum = Val(len.GetValue(5))
+        NumericUpDown17.Maximum = Val(reader.GetValue(5))
         datenbank.Close()
         resser(True)
     End Sub
@@ -185,10 +185,10 @@ Partial Public Class Form1
             datenbank.Close()
             datenbank.Open()
             befehl.Connection = datenbank
-            Dim len As OleDbDataReader = befehl.ExecuteReader
-            len.Read()
+            Dim reader As OleDbDataReader = befehl.ExecuteReader
+            reader.Read()
             For i As Short = 0 To 3
-                reskosten(i) = len.GetValue(i + 1)
+                reskosten(i) = reader.GetValue(i + 1)
             Next
             datenbank.Close()
             growth = 1.28
@@ -218,17 +218,17 @@ Partial Public Class Form1
         Else
             'truppen waehlen
             Dim befehl As OleDbCommand
-            Dim select2 As String
+            Dim abfrage As String
             ' Index 30 reads row 1 of Sonder. Every other index is used directly as the Truppen
             ' id, without adding one.
             If ComboBox10.SelectedIndex = 30 Then
-                select2 = "Select Holz, Lehm, Eisen, Getreide from Sonder where id = 1"
+                abfrage = "Select Holz, Lehm, Eisen, Getreide from Sonder where id = 1"
             ElseIf ComboBox10.SelectedIndex = -1 Then
                 Exit Sub
             Else
-                select2 = "Select Holz, Lehm, Eisen, Getreide from Truppen where id = ?"
+                abfrage = "Select Holz, Lehm, Eisen, Getreide from Truppen where id = ?"
             End If
-            befehl = New OleDbCommand(select2)
+            befehl = New OleDbCommand(abfrage)
             If ComboBox10.SelectedIndex <> 30 Then befehl.Parameters.AddWithValue("?", ComboBox10.SelectedIndex)
             befehl.Connection = datenbank
             datenbank.Open()
@@ -264,9 +264,9 @@ Partial Public Class Form1
             ' The key is replaced with the current control values, while the combo entry keeps its
             ' position.
             resdorf.Remove(ComboBox8.SelectedItem)
-            Dim hast As Short = 0
-            If RadioButton9.Checked = True Then hast = 1
-            resdorf.Add(TextBox15.Text, New Long() {NumericUpDown9.Value, NumericUpDown10.Value, NumericUpDown11.Value, NumericUpDown12.Value, NumericUpDown13.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown16.Value, NumericUpDown24.Value, hast})
+            Dim t35 As Short = 0
+            If RadioButton9.Checked = True Then t35 = 1
+            resdorf.Add(TextBox15.Text, New Long() {NumericUpDown9.Value, NumericUpDown10.Value, NumericUpDown11.Value, NumericUpDown12.Value, NumericUpDown13.Value, NumericUpDown14.Value, NumericUpDown15.Value, NumericUpDown16.Value, NumericUpDown24.Value, t35})
             ComboBox8.Items.Item(ComboBox8.SelectedIndex) = TextBox15.Text
         End If
     End Sub

@@ -23,11 +23,11 @@ Partial Public Class Form1
 
     Private Sub RadioButton9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton9.CheckedChanged
         If ComboBox8.SelectedItem Is Nothing Then Exit Sub
-        Dim akserz As Int16 = 0
+        Dim t35 As Int16 = 0
         ' Slot 9 of the selected village's data stores 1 when RadioButton9 is checked and 0
         ' otherwise.
-        If RadioButton9.Checked Then akserz = 1
-        resdorf(ComboBox8.SelectedItem)(9) = CShort(akserz)
+        If RadioButton9.Checked Then t35 = 1
+        resdorf(ComboBox8.SelectedItem)(9) = t35
     End Sub
 
     Private Sub DörferLöschenToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DörferLöschenToolStripMenuItem2.Click
@@ -69,18 +69,17 @@ Partial Public Class Form1
         If TextBox26.Text = "" Then MsgBox("Geben Sie eine Spielwelt an!") : Exit Sub
         ' The world must have 3 or 4 dot-separated parts, and the second part must be "travian".
         If TextBox26.Text.Split(".").Count < 3 OrElse TextBox26.Text.Split(".").Count > 4 OrElse TextBox26.Text.Split(".")(1) <> "travian" Then MsgBox("Geben Sie die Spielwelt im Format welt1.travian.de an!") : Exit Sub
-        Dim abc As String = "aut=" & WebUtility.UrlEncode(TextBox18.Text) & "&Modus=3&AName=" & WebUtility.UrlEncode(TextBox19.Text) & "&APW=" & WebUtility.UrlEncode(TextBox20.Text) & "&Name=" & WebUtility.UrlEncode(TextBox21.Text) & "&PW=" & WebUtility.UrlEncode(TextBox22.Text) & "&Welt=" & WebUtility.UrlEncode(TextBox26.Text) & "&Art=" & ComboBox15.SelectedIndex & "&Lead=9"
-        Dim prud As String = verb(ComboBox18.Text, abc)
-        If prud = "-2" Then MsgBox("Spieler schon vorhanden!") : Exit Sub
-        If prud = "-1" Then MsgBox("Allianzname in Welt bereits vorhanden!") : Exit Sub
-        If prud = "-3" Then MsgBox("Server ist nicht eingerichtet!") : Exit Sub
-        If prud = "-4" Then MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!") : Exit Sub
+        Dim post As String = "aut=" & WebUtility.UrlEncode(TextBox18.Text) & "&Modus=3&AName=" & WebUtility.UrlEncode(TextBox19.Text) & "&APW=" & WebUtility.UrlEncode(TextBox20.Text) & "&Name=" & WebUtility.UrlEncode(TextBox21.Text) & "&PW=" & WebUtility.UrlEncode(TextBox22.Text) & "&Welt=" & WebUtility.UrlEncode(TextBox26.Text) & "&Art=" & ComboBox15.SelectedIndex & "&Lead=9"
+        Dim antwort As String = verb(ComboBox18.Text, post)
+        If antwort = "-2" Then MsgBox("Spieler schon vorhanden!") : Exit Sub
+        If antwort = "-1" Then MsgBox("Allianzname in Welt bereits vorhanden!") : Exit Sub
+        If antwort = "-3" Then MsgBox("Server ist nicht eingerichtet!") : Exit Sub
+        If antwort = "-4" Then MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!") : Exit Sub
         ' Any other text from the server is its message that nothing was created.
-        If Not IsNumeric(prud) Then MsgBox(prud) : Exit Sub
+        If Not IsNumeric(antwort) Then MsgBox(antwort) : Exit Sub
         MsgBox("Allianz erfolgreich angelegt!")
         allis.Add({ComboBox18.Text, TextBox19.Text, TextBox20.Text, TextBox26.Text, TextBox21.Text, TextBox22.Text, False})
         ComboBox13.Items.Add(TextBox21.Text & " - " & TextBox19.Text & " - " & TextBox26.Text)
-        Dim temp As String = verb(1, 2)
         ComboBox12.Items.Add(TextBox21.Text & " - " & TextBox19.Text & " - " & TextBox26.Text)
     End Sub
     Private Function verb(ByVal prov As String, ByVal post As String) As String
@@ -151,14 +150,14 @@ Partial Public Class Form1
             MsgBox("Eintrag bereits vorhanden!")
         Else
             Dim post As String = "Modus=4&AName=" & WebUtility.UrlEncode(alleng(0)) & "&Welt=" & WebUtility.UrlEncode(alleng(1)) & "&APW=" & WebUtility.UrlEncode(TextBox25.Text) & "&Name=" & WebUtility.UrlEncode(TextBox23.Text) & "&PW=" & WebUtility.UrlEncode(TextBox24.Text) & "&Art=" & ComboBox16.SelectedIndex & "&Rang=0"
-            Dim temp As String = verb(ComboBox17.Text, post)
-            If temp = "-2" Then
+            Dim antwort As String = verb(ComboBox17.Text, post)
+            If antwort = "-2" Then
                 MsgBox("Allianz-Passwort falsch!")
-            ElseIf temp = "-1" Then
+            ElseIf antwort = "-1" Then
                 MsgBox("Spieler mit dem selben Namen bereits in Ally vorhanden! Bitte einloggen!")
-            ElseIf temp = "-3" Then
+            ElseIf antwort = "-3" Then
                 MsgBox("Server ist nicht eingerichtet!")
-            ElseIf temp = "-4" Then
+            ElseIf antwort = "-4" Then
                 MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
             Else
                 MsgBox("Erfolgreich registriert!")
@@ -185,14 +184,14 @@ Partial Public Class Form1
             MsgBox("Eintrag bereits vorhanden!")
         Else
             Dim post As String = "Modus=6&AName=" & WebUtility.UrlEncode(alleng(0)) & "&Welt=" & WebUtility.UrlEncode(alleng(1)) & "&APW=" & WebUtility.UrlEncode(TextBox25.Text) & "&Name=" & WebUtility.UrlEncode(TextBox23.Text) & "&PW=" & WebUtility.UrlEncode(TextBox24.Text) & "&Art=" & ComboBox16.SelectedIndex & "&Rang=0"
-            Dim temp As String = verb(ComboBox17.Text, post)
-            If temp = "-2" Then
+            Dim antwort As String = verb(ComboBox17.Text, post)
+            If antwort = "-2" Then
                 MsgBox("Allianz-Passwort falsch!")
-            ElseIf temp = "-1" Then
+            ElseIf antwort = "-1" Then
                 MsgBox("Spieler-Name oder -Passwort falsch!")
-            ElseIf temp = "-3" Then
+            ElseIf antwort = "-3" Then
                 MsgBox("Server ist nicht eingerichtet!")
-            ElseIf temp = "-4" Then
+            ElseIf antwort = "-4" Then
                 MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
             Else
                 MsgBox("Erfolgreich eingeloggt!")
@@ -212,12 +211,12 @@ Partial Public Class Form1
         ' ComboBox12, ComboBox13 and allis share one index per account, so the selected index of
         ' ComboBox12 picks the allis entry. Only the deletion in the alliance asks the server.
         If RadioButton10.Checked Then
-            Dim abc As String = "Modus=5&AName=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(1)) & "&APW=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(2)) & "&Name=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(4)) & "&PW=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(5)) & "&Welt=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(3)) & "&losch="
+            Dim post As String = "Modus=5&AName=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(1)) & "&APW=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(2)) & "&Name=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(4)) & "&PW=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(5)) & "&Welt=" & WebUtility.UrlEncode(allis(ComboBox12.SelectedIndex)(3)) & "&losch="
             If MsgBox("Sie sind dabei, die Allianz auf dem Server zu löschen, wenn dort keine anderen Mitglieder mehr registriert sind! Fortfahren?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
             ' losch=1 is only added after this last confirmation.
-            abc &= "1"
-            Dim ags As String = verb(allis(ComboBox12.SelectedIndex)(0), abc)
-            If ags <> "1" Then MsgBox(ags) : Exit Sub
+            post &= "1"
+            Dim antwort As String = verb(allis(ComboBox12.SelectedIndex)(0), post)
+            If antwort <> "1" Then MsgBox(antwort) : Exit Sub
             MsgBox("Spieler erfolgreich gelöscht!")
         End If
         ' allis and ComboBox13 must go first, because their index is read from ComboBox12,
@@ -261,18 +260,18 @@ Partial Public Class Form1
         If TabControl3.SelectedIndex = 1 Then
             ' The reply holds three Chr(2) parts: the troop data, then two parts of "name Chr(6)
             ' place". The places form the key and the names go into the value.
-            Dim ags As String = verb(allis(ComboBox13.SelectedIndex)(0), "Modus=7&" & anmeldung())
-            Dim ww() As String = ags.Split(Chr(2))
+            Dim antwort As String = verb(allis(ComboBox13.SelectedIndex)(0), "Modus=7&" & anmeldung())
+            Dim teile() As String = antwort.Split(Chr(2))
             ' An error code or a message from the server has no three parts: it is shown.
-            If ww.Count < 3 Then MsgBox(ags) : Exit Sub
+            If teile.Count < 3 Then MsgBox(antwort) : Exit Sub
             ' Example: parts "Ana" Chr(6) "p1" and "Bo" Chr(6) "p2" give the key "p1_p2" and a
             ' value of troops Chr(7) "Ana_Bo".
-            Dim chh As String = ww(1).Split(Chr(6))(1) & "_" & ww(2).Split(Chr(6))(1)
-            Dim chv() As String = {ww(0), Chr(7), ww(1).split(Chr(6))(0), "_", ww(2).Split(Chr(6))(0)}
-            ww(0) = String.Concat(chv)
+            Dim schluessel As String = teile(1).Split(Chr(6))(1) & "_" & teile(2).Split(Chr(6))(1)
+            Dim wert() As String = {teile(0), Chr(7), teile(1).split(Chr(6))(0), "_", teile(2).Split(Chr(6))(0)}
+            teile(0) = String.Concat(wert)
             ' Keyed by the pair of places, so a new fetch for the same pair replaces the stored
             ' entry.
-            If trupinfs.ContainsKey(chh) Then trupinfs(chh) = ww(0) Else trupinfs.Add(chh, ww(0))
+            If trupinfs.ContainsKey(schluessel) Then trupinfs(schluessel) = teile(0) Else trupinfs.Add(schluessel, teile(0))
             aktual()
         End If
     End Sub
@@ -281,19 +280,19 @@ Partial Public Class Form1
         If Button32.Text = "Editieren" Then
             panelag(True)
         ElseIf Button32.Text = "Hinzufügen" Then
-            Dim ff(2) As String
+            Dim zeilen(2) As String
             ' Three rows of ten fields each: TextBox32 to 41, 42 to 51 and 52 to 61. Val turns
             ' blank or non-numeric text into 0.
             For i As Int16 = 2 To 11
-                ff(0) &= Val(Panel5.Controls("Textbox" & i + 30).Text) & Chr(5)
-                ff(1) &= Val(Panel5.Controls("Textbox" & i + 40).Text) & Chr(5)
-                ff(2) &= Val(Panel5.Controls("Textbox" & i + 50).Text) & Chr(5)
+                zeilen(0) &= Val(Panel5.Controls("Textbox" & i + 30).Text) & Chr(5)
+                zeilen(1) &= Val(Panel5.Controls("Textbox" & i + 40).Text) & Chr(5)
+                zeilen(2) &= Val(Panel5.Controls("Textbox" & i + 50).Text) & Chr(5)
             Next
             ' Each row is joined with Chr(5) and the trailing separator is trimmed. Rows are
             ' joined with Chr(6). Standort and Herkunft each send a text Chr(6) one value Chr(5)
             ' another, the same layout that aktual splits.
-            Dim abc As String = verb(allis(ComboBox13.SelectedIndex)(0), "Modus=8&" & anmeldung() & "&Trupp=" & WebUtility.UrlEncode(ff(0).Trim(Chr(5)) & Chr(6) & ff(1).Trim(Chr(5)) & Chr(6) & ff(2).Trim(Chr(5))) & "&Standort=" & WebUtility.UrlEncode(TextBox17.Text & Chr(6) & TextBox27.Text & Chr(5) & TextBox28.Text) & "&Herkunft=" & WebUtility.UrlEncode(TextBox29.Text & Chr(6) & TextBox30.Text & Chr(5) & TextBox31.Text))
-            MsgBox(abc)
+            Dim antwort As String = verb(allis(ComboBox13.SelectedIndex)(0), "Modus=8&" & anmeldung() & "&Trupp=" & WebUtility.UrlEncode(zeilen(0).Trim(Chr(5)) & Chr(6) & zeilen(1).Trim(Chr(5)) & Chr(6) & zeilen(2).Trim(Chr(5))) & "&Standort=" & WebUtility.UrlEncode(TextBox17.Text & Chr(6) & TextBox27.Text & Chr(5) & TextBox28.Text) & "&Herkunft=" & WebUtility.UrlEncode(TextBox29.Text & Chr(6) & TextBox30.Text & Chr(5) & TextBox31.Text))
+            MsgBox(antwort)
             panelag(False)
 
         End If

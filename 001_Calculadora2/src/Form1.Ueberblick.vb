@@ -50,15 +50,15 @@ Partial Public Class Form1
                 If match12.Match(source).Success Then
                     For i = 0 To 3 : prodres(i) = CLng(match12.Matches(source).Item(i).Groups.Item(1).Value) : Next
                     Dim match10 As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<AREA href=""http://.*?\.travian\..*?/build.php\?id=\d+"" shape=circle alt=""(.*?) .*? (\d+)"" coords=\d+,\d+,\d+>")
-                    Dim gid As Short, gebid As String, gebstufe As Short, gebresadress() As Long
+                    Dim gid As Short, gebid As String, gebstufe As Short, gebkosten() As Long
                     For gid = 0 To 17
                         gebstufe = CInt(match10.Matches(source).Item(gid).Groups.Item(2).Value) : gebid = match10.Matches(source).Item(gid).Groups.Item(1).Value
                         If Not namenderliste.Contains(gebid) Then Continue For
                         ' The position of a name in namenderliste is also used as the row index
                         ' into resvordorf. Both queries must therefore return their rows in the
                         ' same building order.
-                        Dim didi() As Integer = resvordorf(namenderliste.IndexOf(gebid))
-                        gebresadress = gebaudress(namenderliste.IndexOf(gebid), gebstufe, New Long() {didi(0), didi(1), didi(2), didi(3)})
+                        Dim grundkosten() As Integer = resvordorf(namenderliste.IndexOf(gebid))
+                        gebkosten = gebaudress(namenderliste.IndexOf(gebid), gebstufe, New Long() {grundkosten(0), grundkosten(1), grundkosten(2), grundkosten(3)})
                         ' wiederholung is one flag shared by indices 30, 31 and 32. Only the first
                         ' of these three that appears gets a row, and every later one of any of
                         ' them is skipped.
@@ -67,7 +67,7 @@ Partial Public Class Form1
                         ElseIf {30, 31, 32}.Contains(namenderliste.IndexOf(gebid)) Then
                             wiederholung = True
                         End If
-                        DataGridView3.Rows.Add(namenderliste.IndexOf(gebid), "", gebid, gebstufe, gebresadress(0), gebresadress(1), gebresadress(2), gebresadress(3), gebzeit(gebresadress, aktres, prodres))
+                        DataGridView3.Rows.Add(namenderliste.IndexOf(gebid), "", gebid, gebstufe, gebkosten(0), gebkosten(1), gebkosten(2), gebkosten(3), gebzeit(gebkosten, aktres, prodres))
                     Next
                 Else : MsgBox("Ab T4 kann die Produktion aus der Dorfansicht nicht ausgelesen werden! Bitte manuell eintragen!")
                     ' With production set to 100 for each resource, gebzeit never divides by zero
@@ -77,16 +77,14 @@ Partial Public Class Form1
                     For Each item In match11.Matches(source)
                         Dim gebstufe As Short = CInt(item.Groups(2).Value), gebid As String = item.Groups(1).Value
                         If Not namenderliste.Contains(gebid) Then Continue For
-                        Dim didi() As Integer = resvordorf(namenderliste.IndexOf(gebid))
-                        Dim gebresadress() As Long = gebaudress(namenderliste.IndexOf(gebid), gebstufe, New Long() {didi(0), didi(1), didi(2), didi(3)})
-                        didi = resvordorf(namenderliste.IndexOf(gebid))
-                        gebresadress = gebaudress(namenderliste.IndexOf(gebid), gebstufe, New Long() {didi(0), didi(1), didi(2), didi(3)})
+                        Dim grundkosten() As Integer = resvordorf(namenderliste.IndexOf(gebid))
+                        Dim gebkosten() As Long = gebaudress(namenderliste.IndexOf(gebid), gebstufe, New Long() {grundkosten(0), grundkosten(1), grundkosten(2), grundkosten(3)})
                         If {30, 31, 32}.Contains(namenderliste.IndexOf(gebid)) AndAlso wiederholung = True Then
                             Continue For
                         ElseIf {30, 31, 32}.Contains(namenderliste.IndexOf(gebid)) Then
                             wiederholung = True
                         End If
-                        DataGridView3.Rows.Add(namenderliste.IndexOf(gebid), "", gebid, gebstufe, gebresadress(0), gebresadress(1), gebresadress(2), gebresadress(3), gebzeit(gebresadress, aktres, prodres))
+                        DataGridView3.Rows.Add(namenderliste.IndexOf(gebid), "", gebid, gebstufe, gebkosten(0), gebkosten(1), gebkosten(2), gebkosten(3), gebzeit(gebkosten, aktres, prodres))
                     Next
                 End If : Beep()
             ElseIf Not source.Contains("build.php?id=37") Then
@@ -111,16 +109,16 @@ Partial Public Class Form1
                     ' Cutting past the current coords makes the next IndexOf find the next area.
                     grundressauslese = grundressauslese.Substring(grundressauslese.IndexOf("coords=") + 5)
                     If Not namenderliste.Contains(grundress(gid).Split(" "c)(0)) Then Continue For
-                    Dim didi() As Integer = resvordorf(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)))
+                    Dim grundkosten() As Integer = resvordorf(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)))
                     ' Val gives 0 for a level that is not numeric instead of throwing.
-                    Dim gebresadress() As Long = gebaudress(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), Val(grundress(gid).Split(" "c)(2)), New Long() {didi(0), didi(1), didi(2), didi(3)})
+                    Dim gebkosten() As Long = gebaudress(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), Val(grundress(gid).Split(" "c)(2)), New Long() {grundkosten(0), grundkosten(1), grundkosten(2), grundkosten(3)})
                     'removes the duplicates of the Marketplace,Embassy and Barrack from the gridview
                     If {30, 31, 32}.Contains(namenderliste.IndexOf(grundress(gid).Split(" "c)(0))) AndAlso wiederholung = True Then
                         Continue For
                     ElseIf {30, 31, 32}.Contains(namenderliste.IndexOf(grundress(gid).Split(" "c)(0))) Then
                         wiederholung = True
                     End If
-                    DataGridView3.Rows.Add(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), "", grundress(gid).Split(" "c)(0), Val(grundress(gid).Split(" "c)(2)), gebresadress(0), gebresadress(1), gebresadress(2), gebresadress(3), gebzeit(gebresadress, aktres, prodres))
+                    DataGridView3.Rows.Add(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), "", grundress(gid).Split(" "c)(0), Val(grundress(gid).Split(" "c)(2)), gebkosten(0), gebkosten(1), gebkosten(2), gebkosten(3), gebzeit(gebkosten, aktres, prodres))
                 Next
             ElseIf source.Contains("build.php?id=37") Then
                 'die map wird ausgelesen
@@ -145,17 +143,17 @@ Partial Public Class Form1
                         stelltext = stelltext.Substring(0, stelltext.IndexOf(""""c))
                         grundress.Add(stelltext)
                         If Not namenderliste.Contains(grundress(gid).Split(" "c)(0)) Then Continue For
-                        Dim didi() As Integer = resvordorf(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)))
+                        Dim grundkosten() As Integer = resvordorf(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)))
                         ' Here the level text is converted to Short implicitly, so a non-numeric
                         ' level throws and is caught below.
-                        Dim gebresadress() As Long = gebaudress(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), grundress(gid).Split(" "c)(2), New Long() {didi(0), didi(1), didi(2), didi(3)})
+                        Dim gebkosten() As Long = gebaudress(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), grundress(gid).Split(" "c)(2), New Long() {grundkosten(0), grundkosten(1), grundkosten(2), grundkosten(3)})
                         'removes the duplicates of the Marketplace,Embassy and Barrack from the gridview
                         If {30, 31, 32}.Contains(namenderliste.IndexOf(grundress(gid).Split(" "c)(0))) AndAlso wiederholung = True Then
                             Continue For
                         ElseIf {30, 31, 32}.Contains(namenderliste.IndexOf(grundress(gid).Split(" "c)(0))) Then
                             wiederholung = True
                         End If
-                        DataGridView3.Rows.Add(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), "", grundress(gid).Split(" "c)(0), grundress(gid).Split(" "c)(2), gebresadress(0), gebresadress(1), gebresadress(2), gebresadress(3), gebzeit(gebresadress, aktres, prodres))
+                        DataGridView3.Rows.Add(namenderliste.IndexOf(grundress(gid).Split(" "c)(0)), "", grundress(gid).Split(" "c)(0), grundress(gid).Split(" "c)(2), gebkosten(0), gebkosten(1), gebkosten(2), gebkosten(3), gebzeit(gebkosten, aktres, prodres))
                     Next
                     voranstext = "class=""dx1 g16" : stelltext = source.Substring(source.IndexOf(voranstext) + voranstext.Length)
                     stelltext = stelltext.Substring(stelltext.IndexOf("alt=") + 4)
@@ -172,15 +170,15 @@ Partial Public Class Form1
                         ' points at the entry just added.
                         If stelltext.Split(" "c).Count = 3 Then grundress.Add(stelltext) Else Continue For
                         If Not namenderliste.Contains(grundress(grundress.Count - 1).Split(" "c)(0)) Then Continue For
-                        Dim didi() As Integer = resvordorf(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0)))
-                        Dim gebresadress() As Long = gebaudress(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0)), grundress(grundress.Count - 1).Split(" "c)(2), New Long() {didi(0), didi(1), didi(2), didi(3)})
+                        Dim grundkosten() As Integer = resvordorf(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0)))
+                        Dim gebkosten() As Long = gebaudress(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0)), grundress(grundress.Count - 1).Split(" "c)(2), New Long() {grundkosten(0), grundkosten(1), grundkosten(2), grundkosten(3)})
                         'removes the duplicates of the Marketplace,Embassy and Barrack from the gridview
                         If {30, 31, 32}.Contains(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0))) AndAlso wiederholung = True Then
                             Continue For
                         ElseIf {30, 31, 32}.Contains(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0))) Then
                             wiederholung = True
                         End If
-                        DataGridView3.Rows.Add(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0)), "", grundress(grundress.Count - 1).Split(" "c)(0), grundress(grundress.Count - 1).Split(" "c)(2), gebresadress(0), gebresadress(1), gebresadress(2), gebresadress(3), gebzeit(gebresadress, aktres, prodres))
+                        DataGridView3.Rows.Add(namenderliste.IndexOf(grundress(grundress.Count - 1).Split(" "c)(0)), "", grundress(grundress.Count - 1).Split(" "c)(0), grundress(grundress.Count - 1).Split(" "c)(2), gebkosten(0), gebkosten(1), gebkosten(2), gebkosten(3), gebzeit(gebkosten, aktres, prodres))
                     Next
                     voranstext = "<MAP name=map1><AREA title=""" : stelltext = source.Substring(source.IndexOf(voranstext) + voranstext.Length)
                     stelltext = stelltext.Substring(0, stelltext.IndexOf(""""c))
@@ -206,10 +204,10 @@ Partial Public Class Form1
                 ComboBox8.SelectedItem = dorfname
                 ' A NumericUpDown throws when a value lies outside its Minimum and Maximum. That
                 ' aborts the transfer, and the Catch shows the message.
-                NumericUpDown9.Value = CLng(aktres(0))
-                NumericUpDown10.Value = CLng(aktres(1))
-                NumericUpDown11.Value = CLng(aktres(2))
-                NumericUpDown12.Value = CLng(aktres(3))
+                NumericUpDown9.Value = aktres(0)
+                NumericUpDown10.Value = aktres(1)
+                NumericUpDown11.Value = aktres(2)
+                NumericUpDown12.Value = aktres(3)
                 NumericUpDown13.Value = prodres(0)
                 NumericUpDown14.Value = prodres(1)
                 NumericUpDown15.Value = prodres(2)

@@ -34,11 +34,11 @@ Partial Public Class Form1
                     ' The first checked row sets both max and min. After that only a strictly
                     ' larger or smaller column-4 value replaces them, so on a tie the earlier row
                     ' stays.
-                    If (Not (max <> -1 AndAlso Not (DataGridView1.Rows(i).Cells(4).Value > DataGridView1.Rows(max).Cells(4).Value))) Then
+                    If max = -1 OrElse DataGridView1.Rows(i).Cells(4).Value > DataGridView1.Rows(max).Cells(4).Value Then
                         max = i
 
                     End If
-                    If (Not (min <> -1 AndAlso Not (DataGridView1.Rows(i).Cells(4).Value < DataGridView1.Rows(min).Cells(4).Value))) Then
+                    If min = -1 OrElse DataGridView1.Rows(i).Cells(4).Value < DataGridView1.Rows(min).Cells(4).Value Then
                         min = i
                     End If
 
@@ -77,7 +77,7 @@ Partial Public Class Form1
             Dim sdt As New TimeSpan(0, 0, CInt(time * 60 * 60))
 
             ' Days are shown separately. Hours, minutes and seconds are not zero-padded.
-            TextBox10.Text = Sprache(175) & CStr(Round(m.Min, 2)) & Sprache(176) & CStr(sdt.Days) & (Sprache(164)) & CStr(sdt.Hours) & (":") & CStr(sdt.Minutes) & (":") & CStr(sdt.Seconds) & (Sprache(177)) & (vbCr) & (vbLf) & (vbCr) & (vbLf) & Sprache(178) & DataGridView1.Rows(min).Cells(1).Value & (Sprache(179)) & DataGridView1.Rows(min).Cells(4).Value & (Sprache(180)) & (vbCr) & (vbLf) & (vbCr) & (vbLf) & (Sprache(181)) & DataGridView1.Rows(max).Cells(1).Value & (Sprache(179)) & DataGridView1.Rows(max).Cells(4).Value & (Sprache(180))
+            TextBox10.Text = Sprache(175) & Round(m.Min, 2) & Sprache(176) & sdt.Days & Sprache(164) & sdt.Hours & ":" & sdt.Minutes & ":" & sdt.Seconds & Sprache(177) & vbCrLf & vbCrLf & Sprache(178) & DataGridView1.Rows(min).Cells(1).Value & Sprache(179) & DataGridView1.Rows(min).Cells(4).Value & Sprache(180) & vbCrLf & vbCrLf & Sprache(181) & DataGridView1.Rows(max).Cells(1).Value & Sprache(179) & DataGridView1.Rows(max).Cells(4).Value & Sprache(180)
         ElseIf TabControl2.SelectedIndex = 1 Then
             ' The arguments are days, hours, minutes and seconds of the wanted travel time.
             Dim time As New TimeSpan(CInt(Val(TextBox11.Text)), CInt(Val(TextBox12.Text)), CInt(Val(TextBox13.Text)), CInt(Val(TextBox14.Text)))
@@ -92,15 +92,14 @@ Partial Public Class Form1
             ToolStripProgressBar1.Value = 70
             Application.DoEvents()
             If m.Min > 30 Then
-                Dim Verdopplung As Boolean
-                Dim Rechenzeitverdopplung As String
+                Dim gefunden As Boolean
+                Dim treffer As String
                 ' Tries bonus levels 0 to 20, each adding 10% as on the first tab.
                 For n As Integer = 0 To 20
-                    Verdopplung = False
-                    Rechenzeitverdopplung = ""
+                    gefunden = False
+                    treffer = ""
                     For i As Integer = 0 To 9 'schleife über einheitenarten
-                        Dim generischnereinheitenpaar As KeyValuePair(Of String, Integer) = einheiten.ElementAt(i)
-                        Dim fast As Short = CShort(generischnereinheitenpaar.Value)
+                        Dim fast As Short = einheiten.ElementAt(i).Value
 
                         If CheckBox2.Checked Then
                             fast *= 2
@@ -111,14 +110,14 @@ Partial Public Class Form1
                         ' The tolerance is in seconds and both ends count. A target of 3600 with
                         ' tolerance 60 matches 3540 to 3660.
                         If (sdt.TotalSeconds >= time.TotalSeconds - NumericUpDown6.Value) And (sdt.TotalSeconds <= time.TotalSeconds + NumericUpDown6.Value) Then
-                            Rechenzeitverdopplung += einheiten.ElementAt(i).Key & "    " & einheiten.ElementAt(i).Value & "    " & sdt.ToString & vbNewLine
-                            Verdopplung = True
+                            treffer += einheiten.ElementAt(i).Key & "    " & einheiten.ElementAt(i).Value & "    " & sdt.ToString & vbNewLine
+                            gefunden = True
                         End If
                     Next i
                     ' A level's heading is written only when at least one unit matched it.
-                    If Verdopplung Then
-                        Verdopplung = False
-                        TextBox10.Text &= vbNewLine & Sprache(196) & CStr(n) & ":" & vbNewLine & Rechenzeitverdopplung
+                    If gefunden Then
+                        gefunden = False
+                        TextBox10.Text &= vbNewLine & Sprache(196) & n & ":" & vbNewLine & treffer
                     End If
                 Next
             Else
@@ -126,8 +125,7 @@ Partial Public Class Form1
                 ' heading set above.
                 TextBox10.Text = Sprache(197) & vbNewLine & vbNewLine
                 For i As Integer = 0 To 9
-                    Dim generischnereinheitenpaar As KeyValuePair(Of String, Integer) = einheiten.ElementAt(i)
-                    Dim fast As Short = CShort(generischnereinheitenpaar.Value)
+                    Dim fast As Short = einheiten.ElementAt(i).Value
 
                     If CheckBox2.Checked Then
                         fast *= 2
