@@ -986,11 +986,11 @@ Partial Class Form1
         Me.AGold.AutoSize = True
         Me.AGold.Location = New System.Drawing.Point(456, 137)
         Me.AGold.Name = "AGold"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        InitializeComponentKampfsimulator()
+        InitializeComponentKulturpunkterechner()
+        InitializeComponentWegZeitUndRessourcen()
+        InitializeComponentTruppentool()
+        InitializeComponentAbschluss()
     End Sub
 
 End Class

@@ -5,7 +5,7 @@ Partial Class Form1
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeComponentKampfsimulator()
         Me.AGold.Size = New System.Drawing.Size(77, 17)
         Me.AGold.TabIndex = 8
         Me.AGold.Text = "+10% Gold"

@@ -148,7 +148,6 @@ Partial Public Class Form1
         ' production. Example: 1000 a day gives 43200 seconds for a small one.
         Dim kleiZeit As New TimeSpan(0, 0, 0, Math.Round(500 / kultPunkte * 60 * 60 * 24))
         Dim grosZeit As New TimeSpan(0, 0, 0, Math.Round(2000 / kultPunkte * 60 * 60 * 24))
-        Dim gold As Int64 = nextExtra - rohst
         For index As Int16 = 1 To 20 : Kulturpunkterechner.Controls("B" & index).Text = 0 : Next
         'erstellung Liste leere Zeitpunkte
         Dim vorh As New List(Of List(Of TimeSpan))

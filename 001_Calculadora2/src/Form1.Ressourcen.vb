@@ -87,7 +87,6 @@ Partial Public Class Form1
         Next
         datenbank.Close()
         Dim ust As Short = 1
-        Dim wie As Short = gebs(0)(0)
         Dim resstand() As Long = New Long() {NumericUpDown9.Value, NumericUpDown10.Value, NumericUpDown11.Value, NumericUpDown12.Value}
         Dim growth As Double = 1.28
         ' Growth table: index 0–3 uses 1.67, 4–8 uses 1.8, 36 uses 1.33, 39 uses 1.0275, and every

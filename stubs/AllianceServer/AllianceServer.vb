@@ -7,10 +7,7 @@
 Imports System.Collections.Generic
 Imports System.IO
 Imports System.Linq
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
-Imports System.Threading
 
 Public Class Server
     Inherits HttpStandIn

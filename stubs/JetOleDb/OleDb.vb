@@ -2,7 +2,7 @@
 ' Provider=Microsoft.Jet.OLEDB.4.0), which can't be had here. The work is handed to SQLite
 ' through Mono.Data.Sqlite: the file named by "Data Source=" in the connection string is an
 ' SQLite database. The "Jet OLEDB:Database Password" part is ignored, because SQLite here has no
-' encryption. Only the members that Calculadora2 calls are here (plus GetName).
+' encryption. Only the members that Calculadora2 calls are here.
 Imports System.Collections.Generic
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
