@@ -96,29 +96,29 @@ Partial Public Class Form1
 
         Dim knoten As XmlNode = doc.SelectSingleNode("/Calculadora/KaSim[1]")
         For i As Short = 0 To knoten.ChildNodes.Count - 1
-            Dim knoto As XmlNode = knoten.ChildNodes(i)
+            Dim eintrag As XmlNode = knoten.ChildNodes(i)
             Dim ka As New kampfsatz
-            ka.angreifer = knoto.Attributes("angreifer").Value
+            ka.angreifer = eintrag.Attributes("angreifer").Value
             ' An empty angeg leaves ka.angeg unassigned instead of failing in CBool; ka starts empty
             ' for each record.
-            If knoto.Attributes("angeg").Value <> "" Then
-                ka.angeg = {CBool(knoto.Attributes("angeg").Value)}
+            If eintrag.Attributes("angeg").Value <> "" Then
+                ka.angeg = {CBool(eintrag.Attributes("angeg").Value)}
             End If
-            ka.Anzahl = array64konvert(knoto.Attributes("Anzahl").Value.Split(Chr(2)))
-            ka.Stufe = array16konvert(knoto.Attributes("Stufe").Value.Split(Chr(2)))
-            ka.art = {CShort(knoto.Attributes("art").Value)}
+            ka.Anzahl = array64konvert(eintrag.Attributes("Anzahl").Value.Split(Chr(2)))
+            ka.Stufe = array16konvert(eintrag.Attributes("Stufe").Value.Split(Chr(2)))
+            ka.art = {CShort(eintrag.Attributes("art").Value)}
             ' Val turns a non-numeric ew into 0, while CShort on art throws for one.
-            ka.ew = {CInt(Val(knoto.Attributes("ew").Value))}
-            ka.Gold = {CBool(knoto.Attributes("Gold").Value)}
+            ka.ew = {CInt(Val(eintrag.Attributes("ew").Value))}
+            ka.Gold = {CBool(eintrag.Attributes("Gold").Value)}
             ' Held must hold at least three Chr(2)-separated numbers.
-            ka.Held = {CDbl(knoto.Attributes("Held").Value.Split(Chr(2))(0)), CDbl(knoto.Attributes("Held").Value.Split(Chr(2))(1)), CDbl(knoto.Attributes("Held").Value.Split(Chr(2))(2))}
+            ka.Held = {CDbl(eintrag.Attributes("Held").Value.Split(Chr(2))(0)), CDbl(eintrag.Attributes("Held").Value.Split(Chr(2))(1)), CDbl(eintrag.Attributes("Held").Value.Split(Chr(2))(2))}
 
             ' The angreifer flag decides the dictionary. The key is the decoded element name, so a
             ' duplicate name makes Add throw.
             If ka.angreifer Then
-                offer.Add(idler(knoto.Name, False), ka)
+                offer.Add(idler(eintrag.Name, False), ka)
             Else
-                deffer.Add(idler(knoto.Name, False), ka)
+                deffer.Add(idler(eintrag.Name, False), ka)
             End If
 
         Next
@@ -224,24 +224,24 @@ Partial Public Class Form1
 
     End Sub
     Private Sub XMLWriter()
-        Dim ua As New UnicodeEncoding
-        Using toschreiber As New XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.Desktop & "\test.xml", ua)
+        Dim kodierung As New UnicodeEncoding
+        Using toschreiber As New XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.Desktop & "\test.xml", kodierung)
             With toschreiber
                 .Formatting = Formatting.Indented
                 .Indentation = 4
                 .WriteStartDocument()
                 .WriteStartElement("KaSim")
-                Dim bl, bl2 As String
+                Dim anzahlen, stufen As String
                 ' Only the attacker sets in offer are written.
                 For i As Short = 0 To offer.Count - 1
                     ' Exactly ten Anzahl and Stufe entries are expected per set.
-                    For mw As Short = 0 To 9
-                        bl &= offer.ElementAt(i).Value.Anzahl(mw) & Chr(2)
-                        bl2 &= offer.ElementAt(i).Value.Stufe(mw) & Chr(2)
+                    For j As Short = 0 To 9
+                        anzahlen &= offer.ElementAt(i).Value.Anzahl(j) & Chr(2)
+                        stufen &= offer.ElementAt(i).Value.Stufe(j) & Chr(2)
                     Next
                     ' This drops the separator left after the last value.
-                    bl = bl.Trim(Chr(2))
-                    bl2 = bl2.Trim(Chr(2))
+                    anzahlen = anzahlen.Trim(Chr(2))
+                    stufen = stufen.Trim(Chr(2))
                     .WriteStartElement(idler(offer.ElementAt(i).Key, True))
                     .WriteAttributeString("angeg", "nothing")
                     .WriteAttributeString("angreifer", offer.ElementAt(i).Value.angreifer)
@@ -249,10 +249,10 @@ Partial Public Class Form1
                     .WriteAttributeString("ew", offer.ElementAt(i).Value.ew(0))
                     .WriteAttributeString("Gold", offer.ElementAt(i).Value.Gold(0))
                     .WriteAttributeString("Held", offer.ElementAt(i).Value.Held(0) & Chr(2) & offer.ElementAt(i).Value.Held(1) & Chr(2) & offer.ElementAt(i).Value.Held(2))
-                    .WriteAttributeString("Anzahl", bl)
-                    .WriteAttributeString("Stufe", bl2)
+                    .WriteAttributeString("Anzahl", anzahlen)
+                    .WriteAttributeString("Stufe", stufen)
                     ' The buffers are reset so the next set does not inherit this one's values.
-                    bl = Nothing : bl2 = Nothing
+                    anzahlen = Nothing : stufen = Nothing
                     .WriteEndElement()
                 Next
                 .WriteEndElement()
@@ -349,14 +349,14 @@ Partial Public Class Form1
 
     Private Sub langinc(ByVal text As Byte(), ByVal name As String)
         datenbank.Open()
-        Dim befehl2 As New OleDbCommand("Create Table Sprache(ID integer identity NOT NULL PRIMARY KEY, " & name & " text);", datenbank)
-        befehl2.ExecuteNonQuery()
+        Dim befehl As New OleDbCommand("Create Table Sprache(ID integer identity NOT NULL PRIMARY KEY, " & name & " text);", datenbank)
+        befehl.ExecuteNonQuery()
 
         ' Right after the table is created this column already exists, so the failure is expected
         ' and ignored.
-        befehl2 = New OleDbCommand("Alter Table Sprache Add " & name & " text;", datenbank)
+        befehl = New OleDbCommand("Alter Table Sprache Add " & name & " text;", datenbank)
         Try
-            befehl2.ExecuteNonQuery()
+            befehl.ExecuteNonQuery()
         Catch ex As Exception
 
         End Try
@@ -365,9 +365,9 @@ Partial Public Class Form1
         ' Index 0 is skipped because it holds the language name, not a text.
         For i As Short = 1 To saetze.Count - 1
             ' OleDb binds "?" placeholders by position, so the parameter name has no effect.
-            befehl2 = New OleDbCommand("Insert Into Sprache ( " & name & ") values(?);", datenbank)
-            befehl2.Parameters.AddWithValue("@text", saetze(i))
-            befehl2.ExecuteNonQuery()
+            befehl = New OleDbCommand("Insert Into Sprache ( " & name & ") values(?);", datenbank)
+            befehl.Parameters.AddWithValue("@text", saetze(i))
+            befehl.ExecuteNonQuery()
         Next
         datenbank.Close()
 

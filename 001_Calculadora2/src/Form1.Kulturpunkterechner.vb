@@ -115,7 +115,7 @@ Partial Public Class Form1
         ' Lets the status text repaint before the long computation. It also processes any queued
         ' input.
         Windows.Forms.Application.DoEvents()
-        Dim rohst As Int64 = Convert.ToInt64(NumericUpDown1.Value)
+        Dim vorhanden As Int64 = Convert.ToInt64(NumericUpDown1.Value)
         Dim kultPunkte As Int64 = Convert.ToInt64(NumericUpDown2.Value)
         Dim nextDorf As Int16 = Convert.ToInt16(NumericUpDown4.Value)
         ' Fest has four '#' sections: small durations one per line, large durations one per line,
@@ -130,20 +130,20 @@ Partial Public Class Form1
             Case RadioButton4.Checked
                 nextExtra = (nextDorf - 1) ^ 2 * 2000
                 ' Inverts the cost curve to count further villages the current total already
-                ' covers. Example: rohst 8000 and nextDorf 3 give 2 + 1 - 3 + 1 = 1.
-                newDorf = Math.Floor((rohst / 2000) ^ 0.5 + 1 - nextDorf + 1)
+                ' covers. Example: vorhanden 8000 and nextDorf 3 give 2 + 1 - 3 + 1 = 1.
+                newDorf = Math.Floor((vorhanden / 2000) ^ 0.5 + 1 - nextDorf + 1)
             Case RadioButton3.Checked
                 ' Example: nextDorf 2 gives 1.6, rounded to 2, so 2000. The Else branch takes a
                 ' third of the same value, so 667.
                 nextExtra = Math.Round((nextDorf - 1) ^ 2.3 * 1.6) * 1000
-                newDorf = Math.Floor((rohst / 1000 / 1.6) ^ (1 / 2.3) + 1 - nextDorf + 1)
+                newDorf = Math.Floor((vorhanden / 1000 / 1.6) ^ (1 / 2.3) + 1 - nextDorf + 1)
             Case Else
                 nextExtra = Math.Round(Math.Round((nextDorf - 1) ^ 2.3 * 1.6) * 1000 / 3)
-                newDorf = Math.Floor((rohst * 3 / 1000 / 1.6) ^ (1 / 2.3) + 1 - nextDorf + 1)
+                newDorf = Math.Floor((vorhanden * 3 / 1000 / 1.6) ^ (1 / 2.3) + 1 - nextDorf + 1)
         End Select
         ' kultPunkte is production per day, so this is in days. It must be nonzero for all the
         ' time values below.
-        Dim rohstTime As Double = (nextExtra - rohst) / kultPunkte
+        Dim ohneFesteTage As Double = (nextExtra - vorhanden) / kultPunkte
         ' 500 and 2000 are the points of a small and a large festival, expressed as days of
         ' production. Example: 1000 a day gives 43200 seconds for a small one.
         Dim kleiZeit As New TimeSpan(0, 0, 0, Math.Round(500 / kultPunkte * 60 * 60 * 24))
@@ -166,7 +166,7 @@ Partial Public Class Form1
             kleifest(index - 1) = 0
             If index < 11 Then grofest(index - 1) = 0
         Next
-        Dim gold2 As Double = nextExtra - rohst
+        Dim fehlend As Double = nextExtra - vorhanden
         Dim genauigkeit As Int16 = Convert.ToInt16(NumericUpDown8.Value)
         Dim time As Double
 
@@ -180,9 +180,9 @@ Partial Public Class Form1
             ' production covers in that time. Example: 8640 points a day with genauigkeit 10
             ' removes 1 point per step. genauigkeit must be above zero, or running festivals never
             ' count down.
-            Do Until gold2 <= 0
+            Do Until fehlend <= 0
                 time += genauigkeit
-                gold2 -= kultPunkte / 24 / 60 / 60 * genauigkeit
+                fehlend -= kultPunkte / 24 / 60 / 60 * genauigkeit
                 For index3 As Int32 = 20 To 1 Step -1
                     Dim ud As NumericUpDown = Kulturpunkterechner.Controls("K" & index3)
                     'suche freien Punkt
@@ -191,13 +191,13 @@ Partial Public Class Form1
                         ' Zero means the level is free.
                         If vorh(index3 - 1)(index4).TotalSeconds > 0 Then
                             vorh(index3 - 1)(index4) -= New TimeSpan(0, 0, genauigkeit)
-                        ElseIf gold2 >= 500 + Val(kleinwer(index3 - 1)) * kultPunkte Then
-                            gold2 -= 500
+                        ElseIf fehlend >= 500 + Val(kleinwer(index3 - 1)) * kultPunkte Then
+                            fehlend -= 500
                             kleifest(index3 - 1) += 1
                             vorh(index3 - 1)(index4) = New TimeSpan(0, 0, Val(kleinwer(index3 - 1)) * 60 * 60 * 24)
-                        ElseIf Val(kleinwer(index3 - 1)) < gold2 / kultPunkte Then
-                            gold2 -= 500
-                            gold2 -= kultPunkte * Val(kleinwer(index3 - 1))
+                        ElseIf Val(kleinwer(index3 - 1)) < fehlend / kultPunkte Then
+                            fehlend -= 500
+                            fehlend -= kultPunkte * Val(kleinwer(index3 - 1))
                             time += Val(kleinwer(index3 - 1)) * 24 * 60 * 60
                             kleifest(index3 - 1) += 1
                             GoTo schluss
@@ -220,15 +220,15 @@ schluss:
             vorh.Add(kulturpunkte)
         Next
         ' Captures the small-festival result before time is reused for the large pass.
-        Dim aufwZeit As New TimeSpan(0, 0, Math.Round(time))
+        Dim mitKleinenFesten As New TimeSpan(0, 0, Math.Round(time))
         time = 0
-        gold2 = nextExtra - rohst
+        fehlend = nextExtra - vorhanden
         ToolStripProgressBar1.Value = 70
         Windows.Forms.Application.DoEvents()
         If CheckBox5.Checked Then
-            Do Until gold2 <= 0
+            Do Until fehlend <= 0
                 time += genauigkeit
-                gold2 -= kultPunkte / 24 / 60 / 60 * genauigkeit
+                fehlend -= kultPunkte / 24 / 60 / 60 * genauigkeit
                 ' The large pass only uses K11–K20. It maps them to vorh 10–19, grosswer 0–9 and
                 ' grofest 0–9.
                 For index3 As Int32 = 9 To 0 Step -1
@@ -237,13 +237,13 @@ schluss:
                     For index4 As Int32 = 0 To Val(ud.Value) - 1
                         If vorh(10 + index3)(index4).TotalSeconds > 0 Then
                             vorh(10 + index3)(index4) -= New TimeSpan(0, 0, genauigkeit)
-                        ElseIf gold2 >= 2000 + Val(grosswer(index3)) * kultPunkte Then
-                            gold2 -= 2000
+                        ElseIf fehlend >= 2000 + Val(grosswer(index3)) * kultPunkte Then
+                            fehlend -= 2000
                             grofest(index3) += 1
                             vorh(10 + index3)(index4) = New TimeSpan(0, 0, Val(grosswer(index3)) * 60 * 60 * 24)
-                        ElseIf Val(grosswer(index3)) < gold2 / kultPunkte Then
-                            gold2 -= 2000
-                            gold2 -= kultPunkte * Val(grosswer(index3))
+                        ElseIf Val(grosswer(index3)) < fehlend / kultPunkte Then
+                            fehlend -= 2000
+                            fehlend -= kultPunkte * Val(grosswer(index3))
                             time += Val(grosswer(index3)) * 24 * 60 * 60
                             grofest(index3) += 1
                             ' A final large festival ends the simulation and jumps straight to the
@@ -255,20 +255,20 @@ schluss:
             Loop
         End If
 ausgabe:
-        Dim gldZeit2 As New TimeSpan(0, 0, Math.Round(time))
-        Dim goldZeit As New TimeSpan(0, 0, Math.Round(rohstTime * 60 * 60 * 24))
+        Dim mitGrossenFesten As New TimeSpan(0, 0, Math.Round(time))
+        Dim ohneFeste As New TimeSpan(0, 0, Math.Round(ohneFesteTage * 60 * 60 * 24))
         ' A result of zero, or one no faster than plain production, falls back to the plain
         ' waiting time. This also covers the case where no level is set.
-        If gldZeit2.TotalSeconds >= goldZeit.TotalSeconds Or gldZeit2.TotalSeconds = 0 Then gldZeit2 = goldZeit
-        If aufwZeit.TotalSeconds >= goldZeit.TotalSeconds Or aufwZeit.TotalSeconds = 0 Then aufwZeit = goldZeit
-        TextBox4.Text = Sprache(169) & (nextExtra - rohst) & vbCrLf &
+        If mitGrossenFesten.TotalSeconds >= ohneFeste.TotalSeconds Or mitGrossenFesten.TotalSeconds = 0 Then mitGrossenFesten = ohneFeste
+        If mitKleinenFesten.TotalSeconds >= ohneFeste.TotalSeconds Or mitKleinenFesten.TotalSeconds = 0 Then mitKleinenFesten = ohneFeste
+        TextBox4.Text = Sprache(169) & (nextExtra - vorhanden) & vbCrLf &
             Sprache(170) & newDorf & Sprache(171) & vbCrLf & vbCrLf &
-            Sprache(163) & goldZeit.Days & Sprache(164) & goldZeit.Hours & ":" & goldZeit.Minutes & ":" & goldZeit.Seconds & Sprache(165) & vbCrLf & _
+            Sprache(163) & ohneFeste.Days & Sprache(164) & ohneFeste.Hours & ":" & ohneFeste.Minutes & ":" & ohneFeste.Seconds & Sprache(165) & vbCrLf & _
             vbCrLf & _
             Sprache(166) & kleiZeit.Days & Sprache(164) & kleiZeit.Hours & ":" & kleiZeit.Minutes & ":" & kleiZeit.Seconds & Sprache(167) & vbCrLf & _
             Sprache(168) & grosZeit.Days & Sprache(164) & grosZeit.Hours & ":" & grosZeit.Minutes & ":" & grosZeit.Seconds & Sprache(167) & vbCrLf & vbCrLf & _
-            Sprache(200) & aufwZeit.ToString & vbCrLf & Sprache(201) & kleinkost(0) * kleifest.Sum & Sprache(204) & kleinkost(1) * kleifest.Sum & Sprache(205) & kleinkost(2) * kleifest.Sum & Sprache(206) & kleinkost(3) * kleifest.Sum & Sprache(207) & vbCrLf & vbCrLf & _
-            Sprache(202) & gldZeit2.ToString & vbCrLf & Sprache(203) & grosskost(0) * grofest.Sum & Sprache(204) & grosskost(1) * grofest.Sum & Sprache(205) & grosskost(2) * grofest.Sum & Sprache(206) & grosskost(3) * grofest.Sum & Sprache(207)
+            Sprache(200) & mitKleinenFesten.ToString & vbCrLf & Sprache(201) & kleinkost(0) * kleifest.Sum & Sprache(204) & kleinkost(1) * kleifest.Sum & Sprache(205) & kleinkost(2) * kleifest.Sum & Sprache(206) & kleinkost(3) * kleifest.Sum & Sprache(207) & vbCrLf & vbCrLf & _
+            Sprache(202) & mitGrossenFesten.ToString & vbCrLf & Sprache(203) & grosskost(0) * grofest.Sum & Sprache(204) & grosskost(1) * grofest.Sum & Sprache(205) & grosskost(2) * grofest.Sum & Sprache(206) & grosskost(3) * grofest.Sum & Sprache(207)
         ToolStripStatusLabel1.Text = Sprache(50)
         ToolStripProgressBar1.Value = 100
     End Sub

@@ -17,8 +17,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
-        Dim fen As New client
-        fen.ShowDialog()
+        Dim fenster As New client
+        fenster.ShowDialog()
     End Sub
 
     Private Sub RadioButton9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton9.CheckedChanged

@@ -20,39 +20,39 @@ Partial Public Class Form1
             Dim grundress As New List(Of String)
             Dim Volkstyp As String : If Not source.Contains("class=dyn1") Then Volkstyp = "T3.5" Else Volkstyp = "T3 oder Älter"
             Dim resvordorf As New List(Of Integer())
-            Dim cmd1 As New Data.OleDb.OleDbCommand("Select * From Gebäude", datenbank)
+            Dim befehl As New Data.OleDb.OleDbCommand("Select * From Gebäude", datenbank)
             datenbank.Open()
-            Dim reader1 As Data.OleDb.OleDbDataReader
-            reader1 = cmd1.ExecuteReader
-            Do While reader1.Read
-                resvordorf.Add({CInt(reader1(1)), CInt(reader1(2)), CInt(reader1(3)), CInt(reader1(4)), CInt(reader1(5))})
+            Dim reader As Data.OleDb.OleDbDataReader
+            reader = befehl.ExecuteReader
+            Do While reader.Read
+                resvordorf.Add({CInt(reader(1)), CInt(reader(2)), CInt(reader(3)), CInt(reader(4)), CInt(reader(5))})
             Loop
             datenbank.Close()
             Dim namenderliste As New List(Of String)
             ' The language column name comes from ComboBox14. Each "]" is doubled so the name
             ' stays inside the bracketed identifier.
-            cmd1 = New Data.OleDb.OleDbCommand("Select [" & ComboBox14.Text.Replace("]", "]]") & "] From Sprache where ID > 215 and ID < 256", datenbank)
+            befehl = New Data.OleDb.OleDbCommand("Select [" & ComboBox14.Text.Replace("]", "]]") & "] From Sprache where ID > 215 and ID < 256", datenbank)
             datenbank.Open()
-            reader1 = cmd1.ExecuteReader
-            Do While reader1.Read
-                namenderliste.Add(reader1(0))
+            reader = befehl.ExecuteReader
+            Do While reader.Read
+                namenderliste.Add(reader(0))
             Loop
             datenbank.Close()
             If source.Contains("<SPAN id=villageNameField>") Then
                 'die Daten werden aus der Dorfansicht ausgelesen
-                Dim match1 As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<SPAN id=villageNameField>(.*?)</SPAN>")
-                dorfname = match1.Match(source).Groups.Item(1).Value
-                Volkstyp = "T4" : Dim match11 As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<SPAN id=l\d class=""value "">(\d+)/\d+</SPAN>")
+                Dim dorfnameMuster As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<SPAN id=villageNameField>(.*?)</SPAN>")
+                dorfname = dorfnameMuster.Match(source).Groups.Item(1).Value
+                Volkstyp = "T4" : Dim muster As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<SPAN id=l\d class=""value "">(\d+)/\d+</SPAN>")
                 ' If fewer than four stock values are found, Item(i) throws, and the outer Catch
                 ' shows the error message.
-                Dim i As Short : For i = 0 To 3 : aktres(i) = CLng(match11.Matches(source).Item(i).Groups.Item(1).Value) : Next
-                Dim match12 As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<TD class=num>(\d+) </TD></TR>")
-                If match12.Match(source).Success Then
-                    For i = 0 To 3 : prodres(i) = CLng(match12.Matches(source).Item(i).Groups.Item(1).Value) : Next
-                    Dim match10 As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<AREA href=""http://.*?\.travian\..*?/build.php\?id=\d+"" shape=circle alt=""(.*?) .*? (\d+)"" coords=\d+,\d+,\d+>")
+                Dim i As Short : For i = 0 To 3 : aktres(i) = CLng(muster.Matches(source).Item(i).Groups.Item(1).Value) : Next
+                Dim produktionMuster As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<TD class=num>(\d+) </TD></TR>")
+                If produktionMuster.Match(source).Success Then
+                    For i = 0 To 3 : prodres(i) = CLng(produktionMuster.Matches(source).Item(i).Groups.Item(1).Value) : Next
+                    Dim gebaeudeMuster As Text.RegularExpressions.Regex = New Text.RegularExpressions.Regex("<AREA href=""http://.*?\.travian\..*?/build.php\?id=\d+"" shape=circle alt=""(.*?) .*? (\d+)"" coords=\d+,\d+,\d+>")
                     Dim gid As Short, gebid As String, gebstufe As Short, gebkosten() As Long
                     For gid = 0 To 17
-                        gebstufe = CInt(match10.Matches(source).Item(gid).Groups.Item(2).Value) : gebid = match10.Matches(source).Item(gid).Groups.Item(1).Value
+                        gebstufe = CInt(gebaeudeMuster.Matches(source).Item(gid).Groups.Item(2).Value) : gebid = gebaeudeMuster.Matches(source).Item(gid).Groups.Item(1).Value
                         If Not namenderliste.Contains(gebid) Then Continue For
                         ' The position of a name in namenderliste is also used as the row index
                         ' into resvordorf. Both queries must therefore return their rows in the
@@ -73,8 +73,8 @@ Partial Public Class Form1
                     ' With production set to 100 for each resource, gebzeit never divides by zero
                     ' in this branch.
                     For i = 0 To 3 : prodres(i) = 100 : Next
-                    match11 = New Text.RegularExpressions.Regex("class=""building g\d+"" alt=""(.*?) .*? (\d+)")
-                    For Each item In match11.Matches(source)
+                    muster = New Text.RegularExpressions.Regex("class=""building g\d+"" alt=""(.*?) .*? (\d+)")
+                    For Each item In muster.Matches(source)
                         Dim gebstufe As Short = CInt(item.Groups(2).Value), gebid As String = item.Groups(1).Value
                         If Not namenderliste.Contains(gebid) Then Continue For
                         Dim grundkosten() As Integer = resvordorf(namenderliste.IndexOf(gebid))
