@@ -6,9 +6,7 @@ Partial Public Class Form1
         offer.Clear()
         aktoff = Nothing
         ComboBox2.Items.Clear()
-        Button6_Click(Button6, System.EventArgs.Empty)
-        TextBox1.Text = Sprache(55)
-        TextBox1_LostFocus(TextBox1, System.EventArgs.Empty)
+        ersterAngreifer()
     End Sub
     Private Sub VerteidigerLöschenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VerteidigerLöschenToolStripMenuItem.Click
         If MsgBox(Sprache(149), MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
@@ -16,10 +14,7 @@ Partial Public Class Form1
         aktdeffer.Clear()
         ComboBox3.Items.Clear()
         ComboBox5.Items.Clear()
-        Button11_Click(Button11, System.EventArgs.Empty)
-        TextBox3.Text = Sprache(56)
-        TextBox3_LostFocus(TextBox3, System.EventArgs.Empty)
-        Button12_Click(Button12, System.EventArgs.Empty)
+        ersterVerteidiger()
         ' ComboBox5 must have a selected key of deffer by now, or this lookup throws.
         deffer(ComboBox5.SelectedItem).angeg(0) = True
     End Sub

@@ -58,17 +58,12 @@ Partial Public Class Form1
         ComboBox6.Items.AddRange(kultdorf.Keys.ToArray)
         ComboBox12.Items.AddRange(ComboBox13.Items.Cast(Of Object).ToArray)
         If offer.Count = 0 Then
-            Button6_Click(Button6, System.EventArgs.Empty)
-            TextBox1.Text = Sprache(55)
-            TextBox1_LostFocus(TextBox1, System.EventArgs.Empty)
+            ersterAngreifer()
         Else
             ComboBox2.SelectedIndex = 0
         End If
         If deffer.Count = 0 Then
-            Button11_Click(Button11, System.EventArgs.Empty)
-            TextBox3.Text = Sprache(56)
-            TextBox3_LostFocus(TextBox3, System.EventArgs.Empty)
-            Button12_Click(Button12, System.EventArgs.Empty)
+            ersterVerteidiger()
             deffer(ComboBox5.SelectedItem).angeg(0) = True
         Else
             ' aktdeffer is not saved: the village saved as attacked is the current defender again.
