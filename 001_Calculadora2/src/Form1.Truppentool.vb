@@ -52,11 +52,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
-        Dim uri As System.Uri = Nothing
-        If Not System.Uri.TryCreate(ComboBox18.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
-            MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
-            Exit Sub
-        End If
+        If Not httpAdresse(ComboBox18.Text) Then Exit Sub
         ' The server is remembered and added to both server lists before the other fields are
         ' checked, so it stays listed even when a later check fails.
         If Not servli.Contains(ComboBox18.Text) Then
@@ -73,8 +69,7 @@ Partial Public Class Form1
         Dim antwort As String = verb(ComboBox18.Text, post)
         If antwort = "-2" Then MsgBox("Spieler schon vorhanden!") : Exit Sub
         If antwort = "-1" Then MsgBox("Allianzname in Welt bereits vorhanden!") : Exit Sub
-        If antwort = "-3" Then MsgBox("Server ist nicht eingerichtet!") : Exit Sub
-        If antwort = "-4" Then MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!") : Exit Sub
+        If verbindungsfehler(antwort) Then Exit Sub
         ' Any other text from the server is its message that nothing was created.
         If Not IsNumeric(antwort) Then MsgBox(antwort) : Exit Sub
         MsgBox("Allianz erfolgreich angelegt!")
@@ -105,21 +100,30 @@ Partial Public Class Form1
             Return -4
         End Try
     End Function
-    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
+
+    ' True for an absolute http or https address; for anything else the message is shown.
+    Private Function httpAdresse(ByVal adresse As String) As Boolean
         Dim uri As System.Uri = Nothing
-        If Not System.Uri.TryCreate(ComboBox17.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
-            MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
-            Exit Sub
-        End If
+        If System.Uri.TryCreate(adresse, UriKind.Absolute, uri) AndAlso (uri.Scheme = Uri.UriSchemeHttp OrElse uri.Scheme = Uri.UriSchemeHttps) Then Return True
+        MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
+        Return False
+    End Function
+
+    ' True when antwort is one of verb's own codes: -3 (no script at the address) or -4 (no
+    ' connection); its message is shown.
+    Private Function verbindungsfehler(ByVal antwort As String) As Boolean
+        If antwort = "-3" Then MsgBox("Server ist nicht eingerichtet!") : Return True
+        If antwort = "-4" Then MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!") : Return True
+        Return False
+    End Function
+    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
+        If Not httpAdresse(ComboBox17.Text) Then Exit Sub
         ' The reply to Modus=1 is a list of alliances, each ending in Chr(2). The trailing one is
         ' trimmed so no empty item is added. The error codes and an empty reply (one empty item)
         ' are checked on the first item.
         Dim ant() As String = verb(ComboBox17.Text, "Modus=1").TrimEnd(Chr(2)).Split(Chr(2))
-        If ant(0) = "-3" Then
-            MsgBox("Server ist nicht eingerichtet!")
-        ElseIf ant(0) = "-4" Then
-            MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
-        ElseIf ant(0) = "" Then
+        If verbindungsfehler(ant(0)) Then Exit Sub
+        If ant(0) = "" Then
             MsgBox("Keine Allianzen auf diesem Server!")
         Else
             ComboBox11.Items.Clear()
@@ -130,11 +134,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
-        Dim uri As System.Uri = Nothing
-        If Not System.Uri.TryCreate(ComboBox17.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
-            MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
-            Exit Sub
-        End If
+        If Not httpAdresse(ComboBox17.Text) Then Exit Sub
         If Not servli.Contains(ComboBox17.Text) Then
             servli.Add(ComboBox17.Text)
             ComboBox17.Items.Add(ComboBox17.Text)
@@ -155,11 +155,7 @@ Partial Public Class Form1
                 MsgBox("Allianz-Passwort falsch!")
             ElseIf antwort = "-1" Then
                 MsgBox("Spieler mit dem selben Namen bereits in Ally vorhanden! Bitte einloggen!")
-            ElseIf antwort = "-3" Then
-                MsgBox("Server ist nicht eingerichtet!")
-            ElseIf antwort = "-4" Then
-                MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
-            Else
+            ElseIf Not verbindungsfehler(antwort) Then
                 MsgBox("Erfolgreich registriert!")
                 allis.Add({ComboBox17.Text, alleng(0), TextBox25.Text, alleng(1), TextBox23.Text, TextBox24.Text, CheckBox4.Checked})
                 ComboBox13.Items.Add(TextBox23.Text & " - " & ComboBox11.SelectedItem)
@@ -168,11 +164,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        Dim uri As System.Uri = Nothing
-        If Not System.Uri.TryCreate(ComboBox17.Text, UriKind.Absolute, uri) OrElse uri.Scheme <> Uri.UriSchemeHttp AndAlso uri.Scheme <> Uri.UriSchemeHttps Then
-            MsgBox("Bitte geben Sie den Server im HTTP-Format an!")
-            Exit Sub
-        End If
+        If Not httpAdresse(ComboBox17.Text) Then Exit Sub
         If Not servli.Contains(ComboBox17.Text) Then
             servli.Add(ComboBox17.Text)
             ComboBox17.Items.Add(ComboBox17.Text)
@@ -189,11 +181,7 @@ Partial Public Class Form1
                 MsgBox("Allianz-Passwort falsch!")
             ElseIf antwort = "-1" Then
                 MsgBox("Spieler-Name oder -Passwort falsch!")
-            ElseIf antwort = "-3" Then
-                MsgBox("Server ist nicht eingerichtet!")
-            ElseIf antwort = "-4" Then
-                MsgBox("Ein Unbekannter Fehler trat bei dem Verbindungsversuch auf!")
-            Else
+            ElseIf Not verbindungsfehler(antwort) Then
                 MsgBox("Erfolgreich eingeloggt!")
                 allis.Add({ComboBox17.Text, alleng(0), TextBox25.Text, alleng(1), TextBox23.Text, TextBox24.Text, CheckBox4.Checked})
                 ComboBox13.Items.Add(TextBox23.Text & " - " & ComboBox11.SelectedItem)
