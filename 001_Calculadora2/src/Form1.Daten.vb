@@ -301,10 +301,8 @@ Partial Public Class Form1
         Dim befehl As New OleDbCommand("Create Table Truppen(ID integer identity NOT NULL PRIMARY KEY, name varchar(50), Angriff integer, Vertinf integer, Vertkav integer, Holz long, Lehm long, Eisen long, Getreide long, Verbrauch short, Geschwindigkeit short, Typ short, Volk varchar(50), namstr integer);", datenbank)
         befehl.ExecuteNonQuery()
 
-        ' This drops the first decoded character. Records are separated by Chr(2) and fields by
-        ' Chr(1).
-        Dim inhalt = System.Text.Encoding.UTF8.GetString(My.Resources.Truppen).Substring(1)
-        Dim saetze() = inhalt.Split(Chr(2))
+        ' Fields are separated by Chr(1).
+        Dim saetze() = datensaetze(My.Resources.Truppen)
         For i As Short = 0 To saetze.Count - 1
             befehl.CommandText = "Insert Into Truppen Values ("
             Dim felder() = saetze(i).Split(Chr(1))
@@ -330,7 +328,7 @@ Partial Public Class Form1
         befehl = New OleDbCommand("Create Table Sonder(ID integer NOT NULL PRIMARY KEY, Holz long, Lehm long, Eisen long, Getreide long);", datenbank)
         befehl.ExecuteNonQuery()
         For Each tabelle As KeyValuePair(Of String, Byte()) In {New KeyValuePair(Of String, Byte())("Gebäude", My.Resources.Gebaude), New KeyValuePair(Of String, Byte())("Sonder", My.Resources.Sonder)}
-            For Each satz As String In System.Text.Encoding.UTF8.GetString(tabelle.Value).Substring(1).Split(Chr(2))
+            For Each satz As String In datensaetze(tabelle.Value)
                 Dim felder() As String = satz.Split(Chr(1))
                 befehl = New OleDbCommand("Insert Into " & tabelle.Key & " Values (" & String.Join(", ", Enumerable.Repeat("?", felder.Count)) & ");", datenbank)
                 For Each feld As String In felder
@@ -343,9 +341,14 @@ Partial Public Class Form1
 
         ' The first Chr(2) record of the resource is the language name and becomes the column
         ' name.
-        langinc(My.Resources.Deutsch, System.Text.Encoding.UTF8.GetString(My.Resources.Deutsch).Substring(1).Split(Chr(2))(0))
+        langinc(My.Resources.Deutsch, datensaetze(My.Resources.Deutsch)(0))
 
     End Sub
+
+    ' The records of a resource text: the UTF-8 text after its byte order mark, split by Chr(2).
+    Private Function datensaetze(ByVal text As Byte()) As String()
+        Return System.Text.Encoding.UTF8.GetString(text).Substring(1).Split(Chr(2))
+    End Function
 
     Private Sub langinc(ByVal text As Byte(), ByVal name As String)
         datenbank.Open()
@@ -360,8 +363,7 @@ Partial Public Class Form1
         Catch ex As Exception
 
         End Try
-        Dim inhalt = System.Text.Encoding.UTF8.GetString(text).Substring(1)
-        Dim saetze() = inhalt.Split(Chr(2))
+        Dim saetze() = datensaetze(text)
         ' Index 0 is skipped because it holds the language name, not a text.
         For i As Short = 1 To saetze.Count - 1
             ' OleDb binds "?" placeholders by position, so the parameter name has no effect.
